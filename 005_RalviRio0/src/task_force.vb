@@ -1,0 +1,55 @@
+''' <summary>
+''' Each button sets a per-user policy value to 0 and then starts the tool. The launch happens even
+''' when the registry write fails.
+''' </summary>
+Public Class task_force
+    Dim asdf As String = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
+    Dim asdf2 As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        Try
+            ' OpenSubKey returns Nothing when the key is absent, so SetValue then throws and the
+            ' catch skips it without creating the key.
+            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
+            DR.SetValue("DisableRegistryTools", 0)
+            DR.Close()
+        Catch ex As Exception
+        End Try
+        runx("regedit.exe")
+    End Sub
+    ''' <summary>
+    ''' Launch errors are swallowed, so a missing program gives no message.
+    ''' </summary>
+    Sub runx(type As String)
+        Try
+            Shell(type, AppWinStyle.NormalFocus)
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        Try
+            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
+            DR.SetValue("DisableCMD", 0)
+            DR.Close()
+        Catch ex As Exception
+        End Try
+        runx("cmd.exe")
+    End Sub
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
+        Try
+            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
+            DR.SetValue("DisableTaskMgr", 0)
+            DR.Close()
+        Catch ex As Exception
+        End Try
+        runx("taskmgr.exe")
+    End Sub
+    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
+        Try
+            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf2, True)
+            DR.SetValue("NoControlPanel", 0)
+            DR.Close()
+        Catch ex As Exception
+        End Try
+        runx("control.exe")
+    End Sub
+End Class
