@@ -1,0 +1,33 @@
+Imports System.Reflection
+
+''' <summary>
+''' Runs one scenario of the tests in a process of its own: for paths that end the process (End),
+''' or that need an environment fixed at its start (Mono reads TMPDIR once).
+''' </summary>
+Module Child
+    ''' <summary>Tests.exe Class.Method: runs that Shared Sub on a UI thread.</summary>
+    Sub Main(args As String())
+        Dim parts() As String = args(0).Split("."c)
+        Dim m As MethodInfo = GetType(Child).Assembly.GetType("Tests." & parts(0)).GetMethod(parts(1))
+        Ui.Run(Sub() m.Invoke(Nothing, Nothing))
+    End Sub
+
+    ''' <summary>Runs the scenario in a child process with these variables; returns what it printed.</summary>
+    Function Run(scenario As String, ParamArray variables() As String) As String
+        Dim info As New ProcessStartInfo("mono", """" & GetType(Child).Assembly.Location & """ " & scenario) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        For i As Integer = 0 To variables.Length - 1 Step 2
+            info.EnvironmentVariables(variables(i)) = variables(i + 1)
+        Next
+        Using p As Process = Process.Start(info)
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            Assert.True(p.WaitForExit(60000), "the scenario did not end")
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>A new empty folder under the system's temp folder.</summary>
+    Function NewFolder() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    End Function
+End Module
