@@ -26,6 +26,20 @@ Module Child
         End Using
     End Function
 
+    ''' <summary>Starts, or with "stop" stops, a stand-in server by its script in stubs/.</summary>
+    Sub Stub(script As String, Optional action As String = "start")
+        Using p As Process = Process.Start("bash", Path.Combine(Repo, "stubs", script) & " " & action)
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>The repository's folder.</summary>
+    ReadOnly Property Repo As String
+        Get
+            Return Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", ".."))
+        End Get
+    End Property
+
     ''' <summary>A new empty folder under the system's temp folder.</summary>
     Function NewFolder() As String
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName

@@ -71,6 +71,8 @@ Module Ui
         Dim t As Type = f.GetType()
         If t.Name = "MessageBoxForm" Then
             shown.Add(CStr(t.GetField("msgbox_text", Hidden).GetValue(f)))
+            ' Printed too, for a child process that the answer ends (see Child.vb).
+            Console.WriteLine("message: " & shown.Last())
             For Each b As Button In CType(t.GetField("buttons", Hidden).GetValue(f), Button())
                 If b IsNot Nothing AndAlso b.Text.Replace("&", "") = answer Then b.PerformClick() : Return True
             Next
