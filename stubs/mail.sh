@@ -3,12 +3,11 @@
 # 127.0.0.1:587. Received messages land in stubs/run/mail/.
 set -euo pipefail
 here="$(cd "$(dirname "$0")" && pwd)"
-pidfile="$here/run/smtp.pid"
-if [ -f "$pidfile" ]; then kill "$(cat "$pidfile")" 2>/dev/null || true; rm -f "$pidfile"; sleep 0.5; fi
+# One server a machine: a copy started from another checkout goes too.
+pkill -f "python3 .*/smtp.py " 2>/dev/null && sleep 0.5
 [ "${1:-start}" = stop ] && exit 0
 bash "$here/ca.sh" smtp.gmail.com
 nohup /usr/bin/python3 "$here/smtp.py" "$here/run/smtp.gmail.com.crt" "$here/run/smtp.gmail.com.key" "$here/run/mail" \
   > "$here/run/smtp.log" 2>&1 &
-echo $! > "$pidfile"
 for _ in $(seq 50); do grep -q listening "$here/run/smtp.log" && exit 0; sleep 0.1; done
 cat "$here/run/smtp.log"; exit 1
