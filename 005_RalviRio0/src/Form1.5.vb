@@ -8,7 +8,6 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Custom As System.Windows.Forms.Label
 
     ''' <summary>
     ''' Deletes one listed threat per tick. Each step has its own Try, so a failure in one step does

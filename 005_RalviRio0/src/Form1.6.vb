@@ -17,7 +17,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Form10.Visible = True
     End Sub
 
@@ -309,7 +309,7 @@ Partial Public Class Form1
             End Try
             Try
                 Dim md5 As String = GetMD5(paths)
-                If scanbox.Text.Contains(md5) Then
+                If tlll.Text.Contains(md5) Then
                     Try
                         SetAttr(paths, FileAttribute.Normal)
                         Call delay(paths)

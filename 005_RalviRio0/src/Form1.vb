@@ -121,7 +121,6 @@ Partial Public Class Form1
     Friend WithEvents Button16 As System.Windows.Forms.Button
     Friend WithEvents ListBox7 As System.Windows.Forms.ListBox
     Friend WithEvents TabPage15 As System.Windows.Forms.TabPage
-    Friend WithEvents Custom As System.Windows.Forms.Label
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
     Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox

@@ -15,6 +15,10 @@ Public Class superxana
     Dim database As New TextBox
     Dim ws As Net.WebClient
 
+    Private Sub superxana_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Timer1.Start()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Interval = 2
 
