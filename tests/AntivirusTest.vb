@@ -52,4 +52,99 @@ Public Class AntivirusTest
     Sub ExitOnRegformEndsTheProgram()
         Assert.Equal("regform shown", Child.Run("AntivirusTest.ExitAtRegform").Trim())
     End Sub
+    ''' <summary>Puts the files' hashes in listvir.txt with the virus-list tool, as a user does.</summary>
+    Friend Shared Sub Listed(ParamArray files() As String)
+        File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "listvir.txt"), "")
+        Dim tool As New XXProj.Form1()
+        tool.Show()
+        Ui.Answer(files, Sub()
+                             For Each f As String In files
+                                 tool.Button1.PerformClick()
+                             Next
+                         End Sub)
+        tool.Close()
+    End Sub
+
+    ''' <summary>Chooses the folder for a custom scan and starts it.</summary>
+    Private Shared Sub CustomScan(main As Form1, folder As String)
+        Ui.Answer({folder}, Sub() main.Button11.PerformClick())
+        Assert.Equal(folder, main.Custom.Text)
+        main.Button15.PerformClick()
+    End Sub
+
+    Private Shared Function Fill(folder As String, count As Integer) As String
+        For i As Integer = 1 To count
+            File.WriteAllText(Path.Combine(folder, "clean" & i & ".txt"), "clean " & i)
+        Next
+        Return folder
+    End Function
+
+    <Fact>
+    Sub CustomScanFindsListedFilesAndRemovesThem()
+        Dim folder As String = Fill(Child.NewFolder(), 2)
+        Dim bad1 As String = Path.Combine(folder, "bad1.exe")
+        Dim bad2 As String = Path.Combine(Directory.CreateDirectory(Path.Combine(folder, "sub")).FullName, "bad2.exe")
+        File.WriteAllText(bad1, "virus one")
+        File.WriteAllText(bad2, "virus two")
+        File.SetAttributes(bad2, FileAttributes.ReadOnly)
+        Ui.Run(Sub()
+                   Listed(bad1, bad2)
+                   Dim main As Form1 = Started()
+                   Dim shown = Ui.Answer({"OK"}, Sub()
+                                                     CustomScan(main, folder)
+                                                     Assert.True(Ui.WaitFor(Function() main.Button11.Enabled), "the scan did not end")
+                                                 End Sub)
+                   Assert.Equal({"Threat(s) detected!"}, shown)
+                   Assert.Equal({bad1, bad2}, main.ListBox4.Items.Cast(Of String).OrderBy(Function(f) f.Length))
+                   main.ListBox4.SelectedItem = bad1
+                   Ui.Answer({"OK"}, Sub() main.Button16.PerformClick())
+                   Assert.False(File.Exists(bad1))
+                   Assert.True(File.Exists(bad2))
+                   main.ListBox4.SelectedItem = bad2
+                   Ui.Answer({"OK"}, Sub() main.Button16.PerformClick())
+                   ' With the list empty, Remove says all are gone (Remove All needs the registered
+                   ' protection's Timer10 to enable it).
+                   Assert.Equal({"Scan will be stopped. Do you want to continue?", "All threat(s) was removed"}, Ui.Answer({"OK", "OK"}, Sub() main.Button16.PerformClick()))
+               End Sub)
+        Assert.False(File.Exists(bad2))
+        Assert.Equal(2, Directory.GetFiles(folder).Length)
+    End Sub
+
+    <Fact>
+    Sub CustomScanOfACleanFolderFindsNothing()
+        Dim folder As String = Fill(Child.NewFolder(), 3)
+        Ui.Run(Sub()
+                   Listed("/etc/hostname")
+                   Dim main As Form1 = Started()
+                   Dim shown = Ui.Answer({"OK"}, Sub()
+                                                     CustomScan(main, folder)
+                                                     Ui.WaitFor(Function() main.Button11.Enabled)
+                                                 End Sub)
+                   Assert.Equal({"No Threats were detected"}, shown)
+                   Assert.Equal(0, main.ListBox4.Items.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub CustomScanPausesResumesAndStopsWhenAsked()
+        Dim folder As String = Fill(Child.NewFolder(), 40)
+        Ui.Run(Sub()
+                   Dim main As Form1 = Started()
+                   CustomScan(main, folder)
+                   Assert.True(Ui.WaitFor(Function() main.ProgressBar6.Value > 2))
+                   main.custom_pause.PerformClick()
+                   Dim paused As Integer = main.ProgressBar6.Value
+                   Ui.Settle(600)
+                   Assert.Equal("Resume", main.custom_pause.Text)
+                   Assert.InRange(main.ProgressBar6.Value, paused, paused + 1)
+                   main.custom_pause.PerformClick()
+                   Assert.True(Ui.WaitFor(Function() main.ProgressBar6.Value > paused + 2))
+                   Ui.Answer({"No"}, Sub() main.stopcustomscan.PerformClick())
+                   Assert.True(main.Timer13.Enabled)
+                   Dim shown = Ui.Answer({"Yes", "OK", "OK"}, Sub() main.stopcustomscan.PerformClick())
+                   Assert.Equal({"Are you sure want to stop current scanning process?", "Scanning has been stopped!", "No threats detected in selected folder!"}, shown)
+                   Assert.False(main.Timer13.Enabled)
+                   Assert.True(main.Button11.Enabled)
+               End Sub)
+    End Sub
 End Class

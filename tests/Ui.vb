@@ -7,44 +7,81 @@ Imports System.Threading
 ''' </summary>
 Module Ui
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    ' The answers of the innermost Answer call; an outer call waits while an inner one runs.
+    Private ReadOnly active As New Stack(Of Queue(Of String))
 
-    ''' <summary>Runs body on a new STA thread and rethrows what it throws.</summary>
+    ' The programs keep their default form instances for the life of the process, and a form
+    ' works only on the thread that made it: every test's UI work runs on this one thread.
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Thread
+
+    ''' <summary>Runs body on the tests' one STA UI thread and rethrows what it throws.</summary>
     Sub Run(body As Action)
+        SyncLock work
+            If uiThread Is Nothing Then
+                uiThread = New Thread(Sub()
+                                          For Each item As Action In work.GetConsumingEnumerable()
+                                              item()
+                                          Next
+                                      End Sub) With {.IsBackground = True}
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
         Dim failure As Exception = Nothing
-        Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        t.Join()
+        Using done As New ManualResetEventSlim()
+            work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
     ''' <summary>
     ''' Runs act, answering each modal dialog it opens with the next answer: a button's text for a
     ''' message box ("OK", "Yes", "No", "Cancel"), a path for a file or folder dialog, or "" to
-    ''' cancel one. Returns the texts of the message boxes shown.
+    ''' cancel one. Waits until every answer is given; returns the texts of the message boxes shown.
     ''' </summary>
     Function Answer(answers As IEnumerable(Of String), act As Action) As List(Of String)
         Dim queue As New Queue(Of String)(answers)
         Dim shown As New List(Of String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If queue.Count > 0 AndAlso f.Visible AndAlso Reply(f, queue.Peek(), shown) Then queue.Dequeue()
-                                   Next
-                               End Sub
-        timer.Start()
+        Dim failure As Exception = Nothing
+        Dim running As Boolean = True
+        ' A dialog may be opened inside a timer's tick, where no other timer ticks: a thread of its
+        ' own finds it and answers it through the dialog's own message loop.
+        Dim answerer As New Thread(Sub()
+                                       Do While running And failure Is Nothing
+                                           Thread.Sleep(50)
+                                           If queue.Count = 0 OrElse active.Peek() IsNot queue Then Continue Do
+                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                               If Not {"MessageBoxForm", "DialogForm"}.Contains(f.GetType().Name) OrElse Not f.Visible Then Continue For
+                                               Try
+                                                   If CBool(f.EndInvoke(f.BeginInvoke(Function() Reply(f, queue.Peek(), shown)))) Then queue.Dequeue()
+                                               Catch ex As Exception
+                                                   failure = ex
+                                               End Try
+                                               Exit For
+                                           Next
+                                       Loop
+                                   End Sub) With {.IsBackground = True}
+        active.Push(queue)
+        answerer.Start()
         Try
             act()
+            WaitFor(Function() queue.Count = 0 Or failure IsNot Nothing)
             Settle(300)
         Finally
-            timer.Stop()
+            running = False
+            active.Pop()
         End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
     End Function
 

@@ -23,6 +23,17 @@ Namespace My
 #End If
 #End Region
         
+        '''<summary>
+        '''  Mono's settings provider writes a setting still at its default as an empty value, which
+        '''  reads back as "" (prky "" would pass for registered); setting each value again makes
+        '''  the provider write it.
+        '''</summary>
+        Private Sub KeepDefaults(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles MyBase.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 
