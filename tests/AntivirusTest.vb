@@ -147,4 +147,87 @@ Public Class AntivirusTest
                    Assert.True(main.Button11.Enabled)
                End Sub)
     End Sub
+    ''' <summary>Clicks a link label as a user does.</summary>
+    Friend Shared Sub ClickLink(link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    <Fact>
+    Sub TrayMenuOpensHidesAndStartsACustomScanAndClosingOnlyHides()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Started()
+                   main.HideWindowToolStripMenuItem.PerformClick()
+                   Assert.False(main.Visible)
+                   Assert.True(main.NotifyIcon1.Visible)
+                   main.OpenWindowToolStripMenuItem.PerformClick()
+                   Assert.True(main.Visible)
+                   main.Close()
+                   Assert.False(main.Visible)
+                   ' Custom Scan from the menu shows the window and asks for the folder.
+                   Ui.Answer({""}, Sub() main.ComputerScanToolStripMenuItem.PerformClick())
+                   Assert.True(main.Visible)
+                   Assert.True(main.Button11.Enabled)
+               End Sub)
+    End Sub
+
+    ''' <summary>Child scenario: Exit from the tray menu, answered No and then Yes.</summary>
+    Public Shared Sub ExitFromTray()
+        Dim main As Form1 = Started()
+        Ui.Answer({"No"}, Sub() main.ExitToolStripMenuItem.PerformClick())
+        Console.WriteLine("still running")
+        Ui.Answer({"Yes"}, Sub() main.ExitToolStripMenuItem.PerformClick())
+        Console.WriteLine("not ended")
+    End Sub
+
+    <Fact>
+    Sub ExitFromTheTrayAsksAndEnds()
+        Dim output As String = Child.Run("AntivirusTest.ExitFromTray", "XDG_DATA_HOME", Child.NewFolder())
+        Assert.Contains("message: Are you sure want to quit?" & vbLf & "still running" & vbLf & "message: Are you sure want to quit?", output)
+        Assert.DoesNotContain("not ended", output)
+    End Sub
+
+    <Fact>
+    Sub AboutShowsTheProductAndItsVersion()
+        Ui.Run(Sub()
+                   Started().Button13.PerformClick()
+                   Assert.True(Forms.AboutBox2.Visible)
+                   Assert.Equal("CalteTix Antivirus", Forms.AboutBox2.LabelProductName.Text)
+                   Assert.Equal("Version 5.0.0.2", Forms.AboutBox2.LabelVersion.Text)
+                   Forms.AboutBox2.OKButton.PerformClick()
+                   Assert.False(Forms.AboutBox2.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub MiniWindowMirrorsTheSmartScanAndRestoresTheMainWindow()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Started()
+                   ClickLink(main.LinkLabel1)
+                   Assert.False(main.Visible)
+                   main.ProgressBar7.Maximum = 10
+                   main.ProgressBar7.Value = 4
+                   main.Label16.Text = "40%"
+                   main.det.Text = "1"
+                   Ui.Settle(300)
+                   Dim mini = Forms.mini_form_of_FullScan
+                   Assert.Equal(4, mini.ProgressBar1.Value)
+                   Assert.Equal("40%", mini.lblProgress.Text)
+                   Assert.Equal("1", mini.lblinfected.Text)
+                   mini.Button1.PerformClick()
+                   main.ProgressBar7.Value = 0
+                   Assert.True(main.Visible)
+                   Assert.Equal(FormWindowState.Normal, main.WindowState)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub RefreshReloadsTheVirusList()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Started()
+                   File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "listvir.txt"), vbNewLine & "0123456789ABCDEF0123456789ABCDEF")
+                   main.RefreshToolStripMenuItem.PerformClick()
+                   Dim list = GetType(Form1).GetField("tlll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   Assert.True(Ui.WaitFor(Function() CType(list.GetValue(main), TextBox).Text.Contains("0123456789ABCDEF0123456789ABCDEF"), 5))
+               End Sub)
+    End Sub
 End Class
