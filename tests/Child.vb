@@ -5,11 +5,16 @@ Imports System.Reflection
 ''' or that need an environment fixed at its start (Mono reads TMPDIR once).
 ''' </summary>
 Module Child
-    ''' <summary>Tests.exe Class.Method: runs that Shared Sub on a UI thread.</summary>
+    ''' <summary>Tests.exe Class.Method: runs that Shared Sub on a UI thread and says how it went.</summary>
     Sub Main(args As String())
         Dim parts() As String = args(0).Split("."c)
         Dim m As MethodInfo = GetType(Child).Assembly.GetType("Tests." & parts(0)).GetMethod(parts(1))
-        Ui.Run(Sub() m.Invoke(Nothing, Nothing))
+        Try
+            Ui.Run(Sub() m.Invoke(Nothing, Nothing))
+            Console.WriteLine("scenario passed")
+        Catch ex As Exception
+            Console.WriteLine("scenario failed: " & ex.ToString())
+        End Try
     End Sub
 
     ''' <summary>Runs the scenario in a child process with these variables; returns what it printed.</summary>
