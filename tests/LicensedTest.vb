@@ -66,4 +66,60 @@ Public Class LicensedTest
     Sub RegisteredStartRunsTheProtectionAndUnlocksTheFeatures()
         Registered("Start")
     End Sub
+    ''' <summary>
+    ''' Starts a smart scan over the files: the drive walk finds no drive letters under Mono, so the
+    ''' files stand in the list it fills while the scan prepares (30 seconds).
+    ''' </summary>
+    Private Shared Sub SmartScanOf(main As Form1, files() As String)
+        main.Button12.PerformClick()
+        Assert.Equal(2, main.TabControl3.SelectedIndex)
+        Ui.Settle(300)
+        main.ListBox7.Items.AddRange(files)
+    End Sub
+
+    Public Shared Sub SmartScan()
+        Dim folder As String = Child.NewFolder()
+        Dim files() As String = {"clean.txt", "bad1.exe", "bad2.exe"}.Select(Function(f) Path.Combine(folder, f)).ToArray()
+        Array.ForEach(files, Sub(f) File.WriteAllText(f, f))
+        AntivirusTest.Listed(files(1), files(2))
+        Dim main As Form1 = Opened()
+        Dim shown = Ui.Answer({"OK"}, Sub()
+                                          SmartScanOf(main, files)
+                                          Ui.WaitFor(Function() main.Button12.Enabled, 60)
+                                      End Sub)
+        Assert.Equal({"Threat(s) was detected in your computer!"}, shown)
+        Assert.Equal({files(1), files(2)}, main.ListBox5.Items.Cast(Of String).OrderBy(Function(f) f))
+        main.ListBox5.SelectedItem = files(1)
+        Ui.Answer({"OK"}, Sub() main.Button17.PerformClick())
+        Assert.False(File.Exists(files(1)))
+        shown = Ui.Answer({"OK"}, Sub() main.Button18.PerformClick())
+        Assert.Equal({"All Threats Was Removed Successfully"}, shown)
+        Assert.False(File.Exists(files(2)))
+        Assert.True(File.Exists(files(0)))
+    End Sub
+
+    <Fact>
+    Sub SmartScanFindsListedFilesAndRemovesThem()
+        Registered("SmartScan")
+    End Sub
+
+    Public Shared Sub SmartScanStop()
+        Dim folder As String = Child.NewFolder()
+        Dim files() As String = Enumerable.Range(1, 300).Select(Function(i) Path.Combine(folder, i & ".txt")).ToArray()
+        Array.ForEach(files, Sub(f) File.WriteAllText(f, f))
+        Dim main As Form1 = Opened()
+        SmartScanOf(main, files)
+        Assert.True(Ui.WaitFor(Function() main.ProgressBar7.Value > 2, 60))
+        Ui.Answer({"Cancel"}, Sub() main.Button19.PerformClick())
+        Assert.True(main.Timer5.Enabled)
+        Dim shown = Ui.Answer({"OK", "OK", "OK"}, Sub() main.Button19.PerformClick())
+        Assert.Equal({"Are you sure want to stop scanning process?", "Scanning has been stopped!", "No Threat(s) Detected In Your Computer"}, shown)
+        Assert.False(main.Timer5.Enabled)
+        Assert.True(main.Button12.Enabled)
+    End Sub
+
+    <Fact>
+    Sub SmartScanStopsWhenAsked()
+        Registered("SmartScanStop")
+    End Sub
 End Class
