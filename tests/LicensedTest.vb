@@ -122,4 +122,127 @@ Public Class LicensedTest
     Sub SmartScanStopsWhenAsked()
         Registered("SmartScanStop")
     End Sub
+    ''' <summary>The processes running the program, found by their command line (Mono names them all mono-sgen).</summary>
+    Private Shared Function Running(program As String) As Integer()
+        Return Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).Where(Function(pid) pid.All(AddressOf Char.IsDigit)).Where(
+            Function(pid)
+                Try
+                    Return File.ReadAllText("/proc/" & pid & "/cmdline").Contains(program)
+                Catch ex As IOException
+                    Return False
+                End Try
+            End Function).Select(AddressOf Integer.Parse).ToArray()
+    End Function
+
+    Private Shared Sub KillAll(program As String)
+        For Each pid As Integer In Running(program)
+            Process.GetProcessById(pid).Kill()
+        Next
+    End Sub
+
+    Public Shared Sub Protection()
+        Dim main As Form1 = Opened()
+        main.TabControl2.SelectedTab = main.TabPage10
+        main.Button20.PerformClick()
+        Ui.Settle(1500)
+        Assert.Equal({"Status: Not Active", "Enable", "NOT ACTIVE", "NOT PROTECTED"}, {main.Label22.Text, main.Button20.Text, main.protectionstatus.Text, main.cstatus.Text})
+        Assert.False(main.CheckBox1.Enabled Or main.CheckBox3.Enabled Or main.chkParental.Checked)
+        Array.ForEach(Logs, AddressOf File.Delete)
+        main.Button20.PerformClick()
+        Assert.True(Recorded("exapp.exe"))
+        Assert.True(Ui.WaitFor(Function() Running("xanapc.exe").Length > 0, 10), "xanapc.exe did not start")
+        KillAll("xanapc.exe")
+        Ui.Settle(1500)
+        Assert.Equal({"Status: Active", "Disable", "ACTIVE", "PROTECTED"}, {main.Label22.Text, main.Button20.Text, main.protectionstatus.Text, main.cstatus.Text})
+        Assert.True(main.CheckBox1.Checked And main.CheckBox2.Checked And main.CheckBox3.Checked And main.chkParental.Checked)
+    End Sub
+
+    <Fact>
+    Sub DisablingAndEnablingProtectionShowsInTheStatus()
+        Registered("Protection")
+    End Sub
+
+    Public Shared Sub SettingsBoxes()
+        Dim main As Form1 = Opened()
+        main.TabControl2.SelectedTab = main.TabPage9
+        Dim settings = RalviRio._0.My.MySettings.Default
+        main.CheckBox1.Checked = False
+        Assert.False(main.Timer11.Enabled)
+        main.CheckBox1.Checked = True
+        Assert.True(main.Timer11.Enabled)
+        ' The Run key that every Windows has, in Mono's registry of this process.
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
+        Dim run = Function() Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("EXAPP7")
+        main.CheckBox2.Checked = True
+        Assert.EndsWith("exapp2.exe", CStr(run()))
+        main.CheckBox2.Checked = False
+        Assert.Null(run())
+        Assert.Equal("Danger", main.NotifyIcon1.BalloonTipTitle)
+        Array.ForEach(Logs, AddressOf File.Delete)
+        main.CheckBox3.Checked = False
+        Assert.True(Recorded("netsh.exe Firewall set opmode enable"))
+        main.CheckBox4.Checked = False
+        Assert.Equal("off", settings.auto_update)
+        Assert.False(main.Timer20.Enabled)
+        main.CheckBox4.Checked = True
+        Assert.Equal("on", settings.auto_update)
+        main.chknewsfeed.Checked = True
+        Assert.True(settings.news_feed And main.Timer19.Enabled)
+        main.chknewsfeed.Checked = False
+        Assert.Equal("This function is DISABLED", main.RichTextBox1.Text)
+        Assert.False(settings.news_feed Or main.Timer19.Enabled)
+        main.chkParental.Checked = True
+        Assert.True(Ui.WaitFor(Function() Running("xanapc.exe").Length > 0, 10), "xanapc.exe did not start")
+        Assert.True(settings.Parental_Control)
+        ' Unchecking stops it by the process name xanapc, which Mono does not give it (see README).
+        main.chkParental.Checked = False
+        Assert.False(settings.Parental_Control)
+        KillAll("xanapc.exe")
+    End Sub
+
+    <Fact>
+    Sub SettingsBoxesKeepTheirSettingsAndDoTheirWork()
+        Registered("SettingsBoxes")
+    End Sub
+
+    Public Shared Sub Gadgets()
+        Dim main As Form1 = Opened()
+        Array.ForEach(Logs, AddressOf File.Delete)
+        Dim press = Sub(button As Func(Of Form4, Button))
+                        main.Button14.PerformClick()
+                        Assert.True(Forms.Form4.Visible)
+                        button(Forms.Form4).PerformClick()
+                        Assert.False(Forms.Form4.Visible)
+                    End Sub
+        press(Function(f) f.Button1)
+        Assert.True(Forms.Form5.Visible)
+        press(Function(f) f.Button2)
+        Assert.True(Forms.xanaxx.Visible)
+        press(Function(f) f.Button3)
+        press(Function(f) f.Button5)
+        Assert.True(Forms.FORMMINIGAMES.Visible)
+        press(Function(f) f.Button11)
+        Assert.True(Forms.deleter.Visible)
+        press(Function(f) f.Button12)
+        Assert.True(Forms.task_force.Visible)
+        For Each b In {Forms.task_force.Button1, Forms.task_force.Button2, Forms.task_force.Button3, Forms.task_force.Button4}
+            b.PerformClick()
+        Next
+        For Each pressed In {Function(f As Form4) f.Button4, Function(f As Form4) f.Button6, Function(f As Form4) f.Button7, Function(f As Form4) f.Button8, Function(f As Form4) f.Button10}
+            main.Show()
+            press(pressed)
+        Next
+        main.Show()
+        press(Function(f) f.Button9)
+        For Each program In {"Mini Browser.exe", "Media Player.exe", "vdcvt.exe", "WELRANIX Sound Recorder.exe", "vk.exe", "regedit.exe", "cmd.exe", "taskmgr.exe", "control.exe"}
+            Assert.True(Recorded(program), program & " was not started")
+        Next
+        Assert.True(Ui.WaitFor(Function() Running("xcleaner.exe").Length > 0, 10), "xcleaner.exe did not start")
+        KillAll("xcleaner.exe")
+    End Sub
+
+    <Fact>
+    Sub EveryGadgetButtonOpensItsToolOrStartsItsProgram()
+        Registered("Gadgets")
+    End Sub
 End Class
