@@ -230,4 +230,23 @@ Public Class AntivirusTest
                    Assert.True(Ui.WaitFor(Function() CType(list.GetValue(main), TextBox).Text.Contains("0123456789ABCDEF0123456789ABCDEF"), 5))
                End Sub)
     End Sub
+    ''' <summary>Child scenario: a running program's file whose hash is listed, as get_path lists it.</summary>
+    Public Shared Sub RunningPrograms()
+        Dim bad As String = Path.Combine(Child.NewFolder(), "bad.exe")
+        File.WriteAllText(bad, "running virus")
+        Listed(bad)
+        Dim main As Form1 = Started()
+        ' The list is loaded as the scan buttons and Refresh load it; Start (Button15) then runs scanwin.
+        main.RefreshToolStripMenuItem.PerformClick()
+        main.lst_path.Items.Add(bad)
+        main.proc_scan.Maximum = main.lst_path.Items.Count
+        main.scanwin.Start()
+        Assert.True(Ui.WaitFor(Function() Not File.Exists(bad), 10), "the listed program's file was not removed")
+    End Sub
+
+    <Fact>
+    Sub RunningProgramsWhoseHashIsListedAreRemoved()
+        Dim output As String = Child.Run("AntivirusTest.RunningPrograms", "XDG_DATA_HOME", Child.NewFolder())
+        Assert.True(output.Contains("scenario passed"), output)
+    End Sub
 End Class

@@ -245,4 +245,76 @@ Public Class LicensedTest
     Sub EveryGadgetButtonOpensItsToolOrStartsItsProgram()
         Registered("Gadgets")
     End Sub
+    Public Shared Sub RemovableDrive()
+        Dim drive As String = Child.NewFolder()
+        Dim bad As String = Path.Combine(Directory.CreateDirectory(Path.Combine(drive, "autorun")).FullName, "bad.exe")
+        File.WriteAllText(bad, "usb virus")
+        File.WriteAllText(Path.Combine(drive, "photo.jpg"), "photo")
+        AntivirusTest.Listed(bad)
+        Dim main As Form1 = Opened()
+        ' As Timer11 does for a drive that appears: its root is the selected item, then the scan opens.
+        main.ListBox8.Items.Add(drive)
+        main.ListBox8.SelectedIndex += 1
+        Forms.Removable_Drive_Scanning.Show()
+        Assert.Equal({bad}, Forms.Removable_Drive_Scanning.ListBox1.Items.Cast(Of String))
+        Forms.Removable_Drive_Scanning.Button1.PerformClick()
+        Assert.False(File.Exists(bad))
+        Assert.True(File.Exists(Path.Combine(drive, "photo.jpg")))
+    End Sub
+
+    <Fact>
+    Sub RemovableDriveScanDeletesTheListedFilesOnly()
+        Registered("RemovableDrive")
+    End Sub
+
+    Public Shared Sub GadgetTools()
+        Dim calculator As New Form5()
+        calculator.Show()
+        calculator.TextBox1.Text = "7"
+        calculator.TextBox2.Text = "2"
+        calculator.Button4.PerformClick()
+        Assert.Equal("Result: 3.5", calculator.Label1.Text.Replace(",", "."))
+        calculator.TextBox2.Text = "0"
+        Assert.Equal({"Cannot divide by zero."}, Ui.Answer({"OK"}, Sub() calculator.Button4.PerformClick()))
+        calculator.TextBox2.Text = "two"
+        Assert.Equal({"Please type two numbers."}, Ui.Answer({"OK"}, Sub() calculator.Button1.PerformClick()))
+
+        Dim notes As String = Path.Combine(Child.NewFolder(), "notes.txt")
+        Dim notepad As New xanaxx()
+        notepad.Show()
+        notepad.TextBox1.Text = "remember"
+        Ui.Answer({notes}, Sub() notepad.ToolStrip1.Items(2).PerformClick())
+        Assert.Equal("remember", File.ReadAllText(notes))
+        notepad.ToolStrip1.Items(0).PerformClick()
+        Assert.Equal("", notepad.TextBox1.Text)
+        Ui.Answer({notes}, Sub() notepad.ToolStrip1.Items(1).PerformClick())
+        Assert.Equal("remember", notepad.TextBox1.Text)
+
+        Dim game As New FORMMINIGAMES()
+        game.Show()
+        Dim low As Integer = 1, high As Integer = 100
+        Do
+            Dim guess As Integer = (low + high) \ 2
+            game.TextBox1.Text = guess.ToString()
+            game.Button1.PerformClick()
+            If game.Label2.Text = "Higher!" Then low = guess + 1 Else If game.Label2.Text = "Lower!" Then high = guess - 1 Else Exit Do
+        Loop
+        Assert.StartsWith("Right!", game.Label2.Text)
+
+        Dim victim As String = Path.Combine(Child.NewFolder(), "victim.txt")
+        File.WriteAllText(victim, "x")
+        File.SetAttributes(victim, FileAttributes.ReadOnly)
+        Dim deleter As New deleter()
+        deleter.Show()
+        Ui.Answer({victim}, Sub() deleter.Button1.PerformClick())
+        Ui.Answer({"No"}, Sub() deleter.Button2.PerformClick())
+        Assert.True(File.Exists(victim))
+        Assert.Equal({"Delete " & victim & "?", "The file has been deleted."}, Ui.Answer({"Yes", "OK"}, Sub() deleter.Button2.PerformClick()))
+        Assert.False(File.Exists(victim))
+    End Sub
+
+    <Fact>
+    Sub CalculatorNotepadGameAndDeleterDoTheirWork()
+        Registered("GadgetTools")
+    End Sub
 End Class
