@@ -38,7 +38,7 @@ Public Class LicensedTest
     End Function
 
     ''' <summary>Starts registered and opens the window from the tray.</summary>
-    Private Shared Function Opened() As Form1
+    Friend Shared Function Opened() As Form1
         Dim main As Form1 = StartedRegistered()
         main.OpenWindowToolStripMenuItem.PerformClick()
         Ui.Settle(300)

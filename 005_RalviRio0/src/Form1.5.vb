@@ -535,6 +535,9 @@ Partial Public Class Form1
         Dim defRead As String
         Dim defPath As String
         Try
+            ' A failed download may leave an empty ver.txt behind (Mono does), which would read as
+            ' up to date.
+            If e.Error IsNot Nothing Then Throw e.Error
             Dim curverdef As String = My.Settings.verdef.ToString
             defPath = My.Application.Info.DirectoryPath & "\ver.txt"
             defRead = My.Computer.FileSystem.ReadAllText(defPath)

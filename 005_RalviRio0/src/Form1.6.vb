@@ -6,6 +6,8 @@ Partial Public Class Form1
     Private Sub wa_DownloadFileCompleted(ByVal sender As Object, _
       ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
+            ' A failed download may leave an empty file behind (Mono does): its error is the news.
+            If e.Error IsNot Nothing Then Throw e.Error
 
             RichTextBox1.Clear()
 

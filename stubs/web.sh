@@ -1,0 +1,14 @@
+#!/usr/bin/env bash
+# Starts (or with "stop", stops) the stand-in update server for updates.example and
+# downloads.example: nginx from Debian's packages on 127.0.0.1, http on port 80 and https on 443,
+# with a certificate from stubs/ca.sh. It serves whatever is put in stubs/run/www/.
+set -euo pipefail
+here="$(cd "$(dirname "$0")" && pwd)"
+run="$here/run"
+# One server a machine: a copy started from another checkout, or Debian's own, goes too.
+pkill -x nginx 2>/dev/null && sleep 0.5
+[ "${1:-start}" = stop ] && exit 0
+bash "$here/ca.sh" updates.example downloads.example
+mkdir -p "$run/www" "$run/nginx"
+sed -e "s|@RUN@|$run|g" "$here/nginx.conf" > "$run/nginx/nginx.conf"
+nginx -p "$run/nginx" -c "$run/nginx/nginx.conf"

@@ -1,0 +1,169 @@
+Imports System.Reflection
+Imports RalviRio._0
+
+''' <summary>
+''' The news feed, the definition update and the program update, against the stand-in update
+''' server of stubs/web.sh, which serves what the tests put in stubs/run/www.
+''' </summary>
+Public Class UpdateTest
+    Private Shared ReadOnly Property Forms As RalviRio._0.My.MyProject.MyForms
+        Get
+            Return AntivirusTest.Forms
+        End Get
+    End Property
+
+    ''' <summary>Puts a file on the update server.</summary>
+    Private Shared Sub Serve(name As String, content As String)
+        Dim www As String = Path.Combine(Child.Repo, "stubs", "run", "www")
+        Directory.CreateDirectory(www)
+        File.WriteAllText(Path.Combine(www, name), content)
+    End Sub
+
+    ''' <summary>Runs a scenario of this class in a child process with settings of its own; returns its output.</summary>
+    Private Shared Function Scenario(name As String, Optional server As Boolean = True) As String
+        If Not server Then Child.Stub("web.sh", "stop")
+        Try
+            Return Child.Run("UpdateTest." & name, "XDG_DATA_HOME", Child.NewFolder(), "HOME", Child.NewFolder())
+        Finally
+            If Not server Then Child.Stub("web.sh")
+        End Try
+    End Function
+
+    Private Shared Sub Passes(output As String)
+        Assert.True(output.Contains("scenario passed"), output)
+    End Sub
+
+    ''' <summary>Lets the timer's interval pass: its Tick runs now.</summary>
+    Private Shared Sub Tick(timer As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Beside(name As String) As String
+        Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name)
+    End Function
+
+    Public Shared Sub NewsFeed()
+        File.Delete(Beside("feed.rtf"))
+        Dim main As Form1 = AntivirusTest.Started()
+        main.chknewsfeed.Checked = True
+        Assert.Equal("Updating News Channel...", main.RichTextBox1.Text)
+        Tick(main.Timer19)
+        Ui.WaitFor(Function() main.RichTextBox1.Text <> "Updating News Channel...", 10)
+        Console.WriteLine("news: " & main.RichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Sub CheckingTheNewsBoxShowsTheServedFeed()
+        Serve("feed.rtf", "CalteTix 5.1 is out")
+        Assert.Contains("news: CalteTix 5.1 is out", Scenario("NewsFeed"))
+    End Sub
+
+    <Fact>
+    Sub WithTheServerStoppedTheNewsPanelShowsTheError()
+        Assert.Contains("news: Error: ", Scenario("NewsFeed", server:=False))
+    End Sub
+
+    ''' <summary>Opens the Update window of a registered copy and checks for a new definition.</summary>
+    Private Shared Function CheckDefinition(answers() As String) As List(Of String)
+        File.Delete(Beside("ver.txt"))
+        Dim main As Form1 = LicensedTest.Opened()
+        AntivirusTest.ClickLink(main.LinkLabel4)
+        Assert.Equal("Definition version: 1", Forms.Form7.Label1.Text)
+        Return Ui.Answer(answers, Sub() Forms.Form7.Button1.PerformClick())
+    End Function
+
+    Public Shared Sub NewDefinition()
+        Dim shown = CheckDefinition({"Yes", "OK"})
+        Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 2."}, shown)
+        Assert.Equal("2", RalviRio._0.My.MySettings.Default.verdef)
+        Dim folder As String = Path.GetDirectoryName(Environment.GetEnvironmentVariable("SAMPLE"))
+        Dim main As Form1 = Forms.Form1
+        Ui.Answer({folder}, Sub() main.Button11.PerformClick())
+        Assert.Equal({"Threat(s) detected!"}, Ui.Answer({"OK"}, Sub() main.Button15.PerformClick()))
+        Assert.Equal(Environment.GetEnvironmentVariable("SAMPLE"), main.ListBox4.Items(0))
+    End Sub
+
+    <Fact>
+    Sub ANewerDefinitionIsDownloadedKeptAndUsed()
+        Dim sample As String = Path.Combine(Child.NewFolder(), "new.exe")
+        File.WriteAllText(sample, "a virus of the new definition")
+        Serve("verDefinition.txt", "2")
+        Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
+        Passes(Child.Run("UpdateTest.NewDefinition", "XDG_DATA_HOME", Child.NewFolder(), "HOME", Child.NewFolder(), "SAMPLE", sample))
+        Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
+    End Sub
+
+    Public Shared Sub SameDefinition()
+        Assert.Equal({"This definition is up to date!"}, CheckDefinition({"OK"}))
+    End Sub
+
+    <Fact>
+    Sub TheSameDefinitionIsUpToDate()
+        Serve("verDefinition.txt", "1")
+        Passes(Scenario("SameDefinition"))
+    End Sub
+
+    Public Shared Sub DefinitionError()
+        Dim shown = CheckDefinition({"OK"})
+        Assert.Contains("Connection refused", shown.Single())
+    End Sub
+
+    <Fact>
+    Sub WithTheServerStoppedTheDefinitionCheckShowsTheError()
+        Passes(Scenario("DefinitionError", server:=False))
+    End Sub
+
+    Public Shared Sub AutoUpdate()
+        Dim main As Form1 = LicensedTest.Opened()
+        Dim shown = Ui.Answer({"No"}, Sub() Tick(main.Timer20))
+        Assert.Equal({"Update version available, do you want to udpdate now?"}, shown)
+    End Sub
+
+    <Fact>
+    Sub AutoUpdateOffersANewerProgram()
+        Serve("verDefinition.txt", "1")
+        Serve("xcode.txt", "5.1.0.0")
+        Passes(Scenario("AutoUpdate"))
+    End Sub
+
+    Public Shared Sub AutoUpdateOffline()
+        Dim main As Form1 = LicensedTest.Opened()
+        File.Delete(Beside("versionav.txt"))
+        Tick(main.Timer20)
+        Ui.Settle(3000)
+        Assert.False(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm"))
+        Assert.False(Forms.Form9.Visible Or Forms.Form10.Visible)
+    End Sub
+
+    <Fact>
+    Sub WithTheServerStoppedAutoUpdateOffersNothing()
+        Passes(Scenario("AutoUpdateOffline", server:=False))
+    End Sub
+
+    ''' <summary>Child scenario: the program update from LinkLabel5, saved where SAVE says; it ends the program.</summary>
+    Public Shared Sub ProgramUpdate()
+        Dim main As Form1 = AntivirusTest.Started()
+        Ui.Answer({Environment.GetEnvironmentVariable("SAVE"), "OK", "OK"}, Sub() AntivirusTest.ClickLink(main.LinkLabel5))
+    End Sub
+
+    <Fact>
+    Sub TheProgramUpdateIsSavedWhereChosenAndStarted()
+        File.Copy(Path.Combine(Child.Repo, "build", "StandIn.exe"), Path.Combine(Child.Repo, "stubs", "run", "www", "xea.exe"), True)
+        Dim saved As String = Path.Combine(Child.NewFolder(), "xea.exe")
+        Dim output As String = Child.Run("UpdateTest.ProgramUpdate", "XDG_DATA_HOME", Child.NewFolder(), "SAVE", saved)
+        Assert.Contains("message: Download setup complete!", output)
+        Assert.Equal(File.ReadAllBytes(Path.Combine(Child.Repo, "build", "StandIn.exe")), File.ReadAllBytes(saved))
+        Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(Path.GetDirectoryName(saved), "stand-in.log")), 10), "the saved installer was not started")
+    End Sub
+
+    <Fact>
+    Sub WithTheServerStoppedTheProgramUpdateAsksToInstallByHand()
+        Child.Stub("web.sh", "stop")
+        Try
+            Dim output As String = Child.Run("UpdateTest.ProgramUpdate", "XDG_DATA_HOME", Child.NewFolder(), "SAVE", Path.Combine(Child.NewFolder(), "xea.exe"))
+            Assert.Contains("Please start installation process manually!", output)
+        Finally
+            Child.Stub("web.sh")
+        End Try
+    End Sub
+End Class
