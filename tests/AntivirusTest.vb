@@ -181,7 +181,7 @@ Public Class AntivirusTest
 
     <Fact>
     Sub ExitFromTheTrayAsksAndEnds()
-        Dim output As String = Child.Run("AntivirusTest.ExitFromTray", "XDG_DATA_HOME", Child.NewFolder())
+        Dim output As String = Child.RunApart("AntivirusTest.ExitFromTray")
         Assert.Contains("message: Are you sure want to quit?" & vbLf & "still running" & vbLf & "message: Are you sure want to quit?", output)
         Assert.DoesNotContain("not ended", output)
     End Sub
@@ -246,7 +246,7 @@ Public Class AntivirusTest
 
     <Fact>
     Sub RunningProgramsWhoseHashIsListedAreRemoved()
-        Dim output As String = Child.Run("AntivirusTest.RunningPrograms", "XDG_DATA_HOME", Child.NewFolder())
+        Dim output As String = Child.RunApart("AntivirusTest.RunningPrograms")
         Assert.True(output.Contains("scenario passed"), output)
     End Sub
 End Class

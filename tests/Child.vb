@@ -31,6 +31,14 @@ Module Child
         End Using
     End Function
 
+    ''' <summary>
+    ''' Runs the scenario as Run does, with settings and a registry of its own (Mono keeps them
+    ''' under XDG_DATA_HOME and HOME), so that what it sets stays in it.
+    ''' </summary>
+    Function RunApart(scenario As String, ParamArray variables() As String) As String
+        Return Run(scenario, variables.Concat({"XDG_DATA_HOME", NewFolder(), "HOME", NewFolder()}).ToArray())
+    End Function
+
     ''' <summary>Starts, or with "stop" stops, a stand-in server by its script in stubs/.</summary>
     Sub Stub(script As String, Optional action As String = "start")
         Using p As Process = Process.Start("bash", Path.Combine(Repo, "stubs", script) & " " & action)

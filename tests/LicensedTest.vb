@@ -13,7 +13,7 @@ Public Class LicensedTest
 
     ''' <summary>Runs a scenario of this class in a child process of its own; asserts it passed.</summary>
     Private Shared Sub Registered(scenario As String)
-        Dim output As String = Child.Run("LicensedTest." & scenario, "XDG_DATA_HOME", Child.NewFolder(), "HOME", Child.NewFolder())
+        Dim output As String = Child.RunApart("LicensedTest." & scenario)
         Assert.True(output.Contains("scenario passed"), output)
     End Sub
 

@@ -23,7 +23,7 @@ Public Class UpdateTest
     Private Shared Function Scenario(name As String, Optional server As Boolean = True) As String
         If Not server Then Child.Stub("web.sh", "stop")
         Try
-            Return Child.Run("UpdateTest." & name, "XDG_DATA_HOME", Child.NewFolder(), "HOME", Child.NewFolder())
+            Return Child.RunApart("UpdateTest." & name)
         Finally
             If Not server Then Child.Stub("web.sh")
         End Try
@@ -89,7 +89,7 @@ Public Class UpdateTest
         File.WriteAllText(sample, "a virus of the new definition")
         Serve("verDefinition.txt", "2")
         Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
-        Passes(Child.Run("UpdateTest.NewDefinition", "XDG_DATA_HOME", Child.NewFolder(), "HOME", Child.NewFolder(), "SAMPLE", sample))
+        Passes(Child.RunApart("UpdateTest.NewDefinition", "SAMPLE", sample))
         Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
     End Sub
 
@@ -150,7 +150,7 @@ Public Class UpdateTest
     Sub TheProgramUpdateIsSavedWhereChosenAndStarted()
         File.Copy(Path.Combine(Child.Repo, "build", "StandIn.exe"), Path.Combine(Child.Repo, "stubs", "run", "www", "xea.exe"), True)
         Dim saved As String = Path.Combine(Child.NewFolder(), "xea.exe")
-        Dim output As String = Child.Run("UpdateTest.ProgramUpdate", "XDG_DATA_HOME", Child.NewFolder(), "SAVE", saved)
+        Dim output As String = Child.RunApart("UpdateTest.ProgramUpdate", "SAVE", saved)
         Assert.Contains("message: Download setup complete!", output)
         Assert.Equal(File.ReadAllBytes(Path.Combine(Child.Repo, "build", "StandIn.exe")), File.ReadAllBytes(saved))
         Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(Path.GetDirectoryName(saved), "stand-in.log")), 10), "the saved installer was not started")
@@ -160,7 +160,7 @@ Public Class UpdateTest
     Sub WithTheServerStoppedTheProgramUpdateAsksToInstallByHand()
         Child.Stub("web.sh", "stop")
         Try
-            Dim output As String = Child.Run("UpdateTest.ProgramUpdate", "XDG_DATA_HOME", Child.NewFolder(), "SAVE", Path.Combine(Child.NewFolder(), "xea.exe"))
+            Dim output As String = Child.RunApart("UpdateTest.ProgramUpdate", "SAVE", Path.Combine(Child.NewFolder(), "xea.exe"))
             Assert.Contains("Please start installation process manually!", output)
         Finally
             Child.Stub("web.sh")
