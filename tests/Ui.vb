@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Drives forms as a user would: on a thread of their own, answering the modal dialogs that the
-''' programs open with the button or the path a user would give.
+''' Drives forms as a user would: on one UI thread, answering the modal dialogs that the programs
+''' open with the button or the path a user would give.
 ''' </summary>
 Module Ui
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -59,7 +59,7 @@ Module Ui
         Dim answerer As New Thread(Sub()
                                        Do While running And failure Is Nothing
                                            Thread.Sleep(50)
-                                           If queue.Count = 0 OrElse active.Peek() IsNot queue Then Continue Do
+                                           If queue.Count = 0 OrElse Not IsInnermost(queue) Then Continue Do
                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                                If Not {"MessageBoxForm", "DialogForm"}.Contains(f.GetType().Name) OrElse Not f.Visible Then Continue For
                                                Try
@@ -71,7 +71,9 @@ Module Ui
                                            Next
                                        Loop
                                    End Sub) With {.IsBackground = True}
-        active.Push(queue)
+        SyncLock active
+            active.Push(queue)
+        End SyncLock
         answerer.Start()
         Try
             act()
@@ -79,10 +81,18 @@ Module Ui
             Settle(300)
         Finally
             running = False
-            active.Pop()
+            SyncLock active
+                active.Pop()
+            End SyncLock
         End Try
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
+    End Function
+
+    Private Function IsInnermost(queue As Queue(Of String)) As Boolean
+        SyncLock active
+            Return active.Count > 0 AndAlso active.Peek() Is queue
+        End SyncLock
     End Function
 
     ''' <summary>Lets the form's own timers and events run for the given time.</summary>
