@@ -92,7 +92,7 @@ Public Class AntivirusTest
                    Dim main As Form1 = Started()
                    Dim shown = Ui.Answer({"OK"}, Sub()
                                                      CustomScan(main, folder)
-                                                     Assert.True(Ui.WaitFor(Function() main.Button11.Enabled), "the scan did not end")
+                                                     Assert.True(Ui.WaitFor(Function() main.Button11.Enabled), $"the scan did not end: {main.ProgressBar6.Value}/{main.ProgressBar6.Maximum} of {main.ListBox9.Items.Count}, Timer13 {main.Timer13.Enabled}, indexing {main.BackgroundWorker2.IsBusy}, found {main.ListBox4.Items.Count}")
                                                  End Sub)
                    Assert.Equal({"Threat(s) detected!"}, shown)
                    Assert.Equal({bad1, bad2}, main.ListBox4.Items.Cast(Of String).OrderBy(Function(f) f.Length))

@@ -317,4 +317,22 @@ Public Class LicensedTest
     Sub CalculatorNotepadGameAndDeleterDoTheirWork()
         Registered("GadgetTools")
     End Sub
+    Public Shared Sub CustomScanRemoveAll()
+        Dim folder As String = Child.NewFolder()
+        Dim bad() As String = {Path.Combine(folder, "bad1.exe"), Path.Combine(folder, "bad2.exe")}
+        Array.ForEach(bad, Sub(f) File.WriteAllText(f, f))
+        AntivirusTest.Listed(bad)
+        Dim main As Form1 = Opened()
+        Ui.Answer({folder}, Sub() main.Button11.PerformClick())
+        Ui.Answer({"OK"}, Sub() main.Button15.PerformClick())
+        ' Timer10, which the registered start runs, enables Remove All while threats are listed.
+        Assert.True(Ui.WaitFor(Function() main.Button22.Enabled, 5))
+        Assert.Equal({"All threat(s) was REMOVED sucessfully!"}, Ui.Answer({"OK"}, Sub() main.Button22.PerformClick()))
+        Assert.False(File.Exists(bad(0)) Or File.Exists(bad(1)))
+    End Sub
+
+    <Fact>
+    Sub CustomScanRemoveAllDeletesEveryThreatFound()
+        Registered("CustomScanRemoveAll")
+    End Sub
 End Class
