@@ -246,7 +246,6 @@ Public Class AntivirusTest
 
     <Fact>
     Sub RunningProgramsWhoseHashIsListedAreRemoved()
-        Dim output As String = Child.RunApart("AntivirusTest.RunningPrograms")
-        Assert.True(output.Contains("scenario passed"), output)
+        Child.Passed(Child.RunApart("AntivirusTest.RunningPrograms"))
     End Sub
 End Class

@@ -31,6 +31,11 @@ Module Child
         End Using
     End Function
 
+    ''' <summary>Asserts that the scenario whose output this is passed; the output is the message.</summary>
+    Sub Passed(output As String)
+        Assert.True(output.Contains("scenario passed"), output)
+    End Sub
+
     ''' <summary>
     ''' Runs the scenario as Run does, with settings and a registry of its own (Mono keeps them
     ''' under XDG_DATA_HOME and HOME), so that what it sets stays in it.

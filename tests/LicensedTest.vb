@@ -13,8 +13,7 @@ Public Class LicensedTest
 
     ''' <summary>Runs a scenario of this class in a child process of its own; asserts it passed.</summary>
     Private Shared Sub Registered(scenario As String)
-        Dim output As String = Child.RunApart("LicensedTest." & scenario)
-        Assert.True(output.Contains("scenario passed"), output)
+        Child.Passed(Child.RunApart("LicensedTest." & scenario))
     End Sub
 
     ''' <summary>The logs of the stand-in programs: those started from the program's folder, and those from the PATH.</summary>

@@ -29,10 +29,6 @@ Public Class UpdateTest
         End Try
     End Function
 
-    Private Shared Sub Passes(output As String)
-        Assert.True(output.Contains("scenario passed"), output)
-    End Sub
-
     ''' <summary>Lets the timer's interval pass: its Tick runs now.</summary>
     Private Shared Sub Tick(timer As Timer)
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
@@ -89,7 +85,7 @@ Public Class UpdateTest
         File.WriteAllText(sample, "a virus of the new definition")
         Serve("verDefinition.txt", "2")
         Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
-        Passes(Child.RunApart("UpdateTest.NewDefinition", "SAMPLE", sample))
+        Child.Passed(Child.RunApart("UpdateTest.NewDefinition", "SAMPLE", sample))
         Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
     End Sub
 
@@ -100,7 +96,7 @@ Public Class UpdateTest
     <Fact>
     Sub TheSameDefinitionIsUpToDate()
         Serve("verDefinition.txt", "1")
-        Passes(Scenario("SameDefinition"))
+        Child.Passed(Scenario("SameDefinition"))
     End Sub
 
     Public Shared Sub DefinitionError()
@@ -110,7 +106,7 @@ Public Class UpdateTest
 
     <Fact>
     Sub WithTheServerStoppedTheDefinitionCheckShowsTheError()
-        Passes(Scenario("DefinitionError", server:=False))
+        Child.Passed(Scenario("DefinitionError", server:=False))
     End Sub
 
     Public Shared Sub AutoUpdate()
@@ -123,7 +119,7 @@ Public Class UpdateTest
     Sub AutoUpdateOffersANewerProgram()
         Serve("verDefinition.txt", "1")
         Serve("xcode.txt", "5.1.0.0")
-        Passes(Scenario("AutoUpdate"))
+        Child.Passed(Scenario("AutoUpdate"))
     End Sub
 
     Public Shared Sub AutoUpdateOffline()
@@ -137,7 +133,7 @@ Public Class UpdateTest
 
     <Fact>
     Sub WithTheServerStoppedAutoUpdateOffersNothing()
-        Passes(Scenario("AutoUpdateOffline", server:=False))
+        Child.Passed(Scenario("AutoUpdateOffline", server:=False))
     End Sub
 
     ''' <summary>Child scenario: the program update from LinkLabel5, saved where SAVE says; it ends the program.</summary>
