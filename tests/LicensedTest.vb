@@ -316,6 +316,29 @@ Public Class LicensedTest
     Sub CalculatorNotepadGameAndDeleterDoTheirWork()
         Registered("GadgetTools")
     End Sub
+
+    Public Shared Sub Layout()
+        Dim main As Form1 = Opened()
+        Dim notepad As New xanaxx()
+        notepad.Show()
+        Dim hidden As New List(Of String)
+        Dim check = Sub(cover As Control, others() As Control)
+                        For Each c As Control In others.Concat({cover})
+                            If c IsNot cover AndAlso cover.Bounds.IntersectsWith(c.Bounds) Then hidden.Add(cover.Name & " covers " & c.Name)
+                            If Not c.Parent.ClientRectangle.Contains(c.Bounds) Then hidden.Add(c.Name & " leaves " & c.Parent.Name)
+                        Next
+                    End Sub
+        check(main.GroupBox3, {main.Label25, main.RichTextBox1, main.LinkLabel5})
+        check(main.ListBox4, {main.stopcustomscan, main.Button22, main.Button16, main.Button15, main.custom_pause})
+        check(main.ListBox5, {main.Button17, main.Button18, main.Button19, main.smart_pause})
+        check(notepad.TextBox1, {notepad.ToolStrip1})
+        Assert.Empty(hidden)
+    End Sub
+
+    <Fact>
+    Sub NoControlOfTheScanTabsOrNotepadHidesAnother()
+        Registered("Layout")
+    End Sub
     Public Shared Sub CustomScanRemoveAll()
         Dim folder As String = Child.NewFolder()
         Dim bad() As String = {Path.Combine(folder, "bad1.exe"), Path.Combine(folder, "bad2.exe")}

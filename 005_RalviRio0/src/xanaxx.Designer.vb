@@ -24,8 +24,8 @@ Partial Class xanaxx
         'xanaxx
         '
         Me.ClientSize = New System.Drawing.Size(600, 400)
-        Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "xanaxx"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Notepad"
