@@ -5,10 +5,15 @@
 set -euo pipefail
 here="$(cd "$(dirname "$0")" && pwd)"
 run="$here/run"
-# One server a machine: a copy started from another checkout, or Debian's own, goes too.
-pkill -x nginx 2>/dev/null && sleep 0.5
+pidfile=/var/lib/suite-test-ca/nginx.pid
+# One server a machine: the one whose pid nginx recorded, from whichever checkout, goes; no other.
+if [ -f "$pidfile" ]; then
+  pid=$(cat "$pidfile")
+  if kill "$pid" 2>/dev/null; then while kill -0 "$pid" 2>/dev/null; do sleep 0.1; done; fi
+  rm -f "$pidfile"
+fi
 [ "${1:-start}" = stop ] && exit 0
 bash "$here/ca.sh" updates.example downloads.example
 mkdir -p "$run/www" "$run/nginx"
-sed -e "s|@RUN@|$run|g" "$here/nginx.conf" > "$run/nginx/nginx.conf"
+sed -e "s|@RUN@|$run|g" -e "s|@PID@|$pidfile|" "$here/nginx.conf" > "$run/nginx/nginx.conf"
 nginx -p "$run/nginx" -c "$run/nginx/nginx.conf"

@@ -237,6 +237,9 @@ Public Class LicensedTest
             Assert.True(Recorded(program), program & " was not started")
         Next
         Assert.True(Ui.WaitFor(Function() Running("xcleaner.exe").Length > 0, 10), "xcleaner.exe did not start")
+        ' A cleaner that cannot make its window ends within a few seconds; a working one stays open.
+        Ui.Settle(5000)
+        Assert.True(Running("xcleaner.exe").Length > 0, "xcleaner.exe ended at once")
         KillAll("xcleaner.exe")
     End Sub
 
