@@ -25,9 +25,11 @@ Module Child
             info.EnvironmentVariables(variables(i)) = variables(i + 1)
         Next
         Using p As Process = Process.Start(info)
-            Dim output As String = p.StandardOutput.ReadToEnd()
-            Assert.True(p.WaitForExit(60000), "the scenario did not end")
-            Return output
+            Dim output As Task(Of String) = p.StandardOutput.ReadToEndAsync()
+            Dim ended As Boolean = p.WaitForExit(60000)
+            If Not ended Then p.Kill()
+            Assert.True(ended, "the scenario did not end: " & output.Result)
+            Return output.Result
         End Using
     End Function
 

@@ -47,29 +47,38 @@ Module Ui
     ''' <summary>
     ''' Runs act, answering each modal dialog it opens with the next answer: a button's text for a
     ''' message box ("OK", "Yes", "No", "Cancel"), a path for a file or folder dialog, or "" to
-    ''' cancel one. Waits until every answer is given; returns the texts of the message boxes shown.
+    ''' cancel one. Of dialogs open at once only the newest is answered, as a user must; an answer
+    ''' that it has no button for waits for the next dialog. Waits until every answer is given;
+    ''' returns the texts of the message boxes shown.
     ''' </summary>
     Function Answer(answers As IEnumerable(Of String), act As Action) As List(Of String)
         Dim queue As New Queue(Of String)(answers)
         Dim shown As New List(Of String)
         Dim failure As Exception = Nothing
         Dim running As Boolean = True
+        Dim misses As Integer = 0
         ' A dialog may be opened inside a timer's tick, where no other timer ticks: a thread of its
         ' own finds it and answers it through the dialog's own message loop.
         Dim answerer As New Thread(Sub()
                                        Do While running And failure Is Nothing
                                            Thread.Sleep(50)
                                            If queue.Count = 0 OrElse Not IsInnermost(queue) Then Continue Do
-                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                               If Not {"MessageBoxForm", "DialogForm"}.Contains(f.GetType().Name) OrElse Not f.Visible Then Continue For
-                                               Try
-                                                   If CBool(f.EndInvoke(f.BeginInvoke(Function() Reply(f, queue.Peek(), shown)))) Then queue.Dequeue()
-                                               Catch ex As Exception
-                                                   failure = ex
-                                               End Try
-                                               Exit For
-                                           Next
+                                           ' Of the dialogs open at once only the newest takes a click: an older one closed
+                                           ' first may not end its loop under Mono after the newer one has run in it.
+                                           Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) {"MessageBoxForm", "DialogForm"}.Contains(o.GetType().Name) AndAlso o.Visible)
+                                           If f Is Nothing Then misses = 0 : Continue Do
+                                           Dim answered As Boolean = False
+                                           Try
+                                               answered = CBool(f.EndInvoke(f.BeginInvoke(Function() Reply(f, queue.Peek(), shown))))
+                                           Catch ex As Exception
+                                               failure = ex.GetBaseException()
+                                           End Try
+                                           If answered Then queue.Dequeue()
+                                           misses = If(answered, 0, misses + 1)
+                                           If misses > 100 Then failure = New InvalidOperationException("No button " & queue.Peek() & " on: " & Text(f))
                                        Loop
+                                       ' Printed too: a dialog left open may keep the failure from being thrown.
+                                       If failure IsNot Nothing Then Console.WriteLine("answer failed: " & failure.Message)
                                    End Sub) With {.IsBackground = True}
         SyncLock active
             active.Push(queue)
@@ -114,18 +123,29 @@ Module Ui
         Return True
     End Function
 
+    ''' <summary>The text of a message box; the title of another dialog.</summary>
+    Private Function Text(box As Form) As String
+        Dim field As FieldInfo = box.GetType().GetField("msgbox_text", Hidden)
+        Return If(field Is Nothing, box.Text, CStr(field.GetValue(box)))
+    End Function
+
+    ''' <summary>Answers the dialog; False if it is a message box without that button.</summary>
     Private Function Reply(f As Form, answer As String, shown As List(Of String)) As Boolean
         Dim t As Type = f.GetType()
+        ' A thread-pool thread has no message loop of its own: under Mono a dialog there stops every
+        ' window of the program from answering clicks.
+        If Thread.CurrentThread.IsThreadPoolThread Then Throw New InvalidOperationException("A dialog on a thread-pool thread: " & Text(f))
         If t.Name = "MessageBoxForm" Then
-            shown.Add(CStr(t.GetField("msgbox_text", Hidden).GetValue(f)))
-            ' Printed too, for a child process that the answer ends (see Child.vb).
-            Console.WriteLine("message: " & shown.Last())
             For Each b As Button In CType(t.GetField("buttons", Hidden).GetValue(f), Button())
-                If b IsNot Nothing AndAlso b.Text.Replace("&", "") = answer Then b.PerformClick() : Return True
+                If b Is Nothing OrElse b.Text.Replace("&", "") <> answer Then Continue For
+                shown.Add(Text(f))
+                ' Printed too, for a child process that the answer ends (see Child.vb).
+                Console.WriteLine("message: " & shown.Last())
+                b.PerformClick()
+                Return True
             Next
-            Throw New InvalidOperationException("No button " & answer & " on: " & shown.Last())
+            Return False
         End If
-        If t.Name <> "DialogForm" Then Return False
         Dim owner As Object = t.GetField("owner", Hidden).GetValue(f)
         If TypeOf owner Is FolderBrowserDialog Then
             If answer <> "" Then GetType(FolderBrowserDialog).GetField("selectedPath", Hidden).SetValue(owner, answer)

@@ -68,10 +68,27 @@ Public Class UpdateTest
         Return Ui.Answer(answers, Sub() Forms.Form7.Button1.PerformClick())
     End Function
 
+    ''' <summary>Asserts that the definition is now 2 and that the main window's list, which its scans use, holds SAMPLE's hash.</summary>
+    Private Shared Sub NewDefinitionIsUsed()
+        Assert.Equal("2", RalviRio._0.My.MySettings.Default.verdef)
+        Dim list As TextBox = CType(GetType(Form1).GetField("tlll", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Forms.Form1), TextBox)
+        Assert.Contains(New XXProj.Form1().GetMD5(Environment.GetEnvironmentVariable("SAMPLE")), list.Text)
+    End Sub
+
+    ''' <summary>Serves definition 2, which lists a new sample file; runs the scenario with it and checks the list was kept.</summary>
+    Private Shared Sub WithNewDefinition(scenario As String)
+        Dim sample As String = Path.Combine(Child.NewFolder(), "new.exe")
+        File.WriteAllText(sample, "a virus of the new definition")
+        Serve("verDefinition.txt", "2")
+        Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
+        Child.Passed(Child.RunApart("UpdateTest." & scenario, "SAMPLE", sample))
+        Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
+    End Sub
+
     Public Shared Sub NewDefinition()
         Dim shown = CheckDefinition({"Yes", "OK"})
         Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 2."}, shown)
-        Assert.Equal("2", RalviRio._0.My.MySettings.Default.verdef)
+        NewDefinitionIsUsed()
         Dim folder As String = Path.GetDirectoryName(Environment.GetEnvironmentVariable("SAMPLE"))
         Dim main As Form1 = Forms.Form1
         Ui.Answer({folder}, Sub() main.Button11.PerformClick())
@@ -81,12 +98,7 @@ Public Class UpdateTest
 
     <Fact>
     Sub ANewerDefinitionIsDownloadedKeptAndUsed()
-        Dim sample As String = Path.Combine(Child.NewFolder(), "new.exe")
-        File.WriteAllText(sample, "a virus of the new definition")
-        Serve("verDefinition.txt", "2")
-        Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
-        Child.Passed(Child.RunApart("UpdateTest.NewDefinition", "SAMPLE", sample))
-        Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
+        WithNewDefinition("NewDefinition")
     End Sub
 
     Public Shared Sub SameDefinition()
@@ -111,15 +123,18 @@ Public Class UpdateTest
 
     Public Shared Sub AutoUpdate()
         Dim main As Form1 = LicensedTest.Opened()
-        Dim shown = Ui.Answer({"No"}, Sub() Tick(main.Timer20))
-        Assert.Equal({"Update version available, do you want to udpdate now?"}, shown)
+        Dim shown = Ui.Answer({"OK", "No"}, Sub() Tick(main.Timer20))
+        Assert.Equal({"The definition has been updated to version 2.", "Update version available, do you want to udpdate now?"}, shown)
+        NewDefinitionIsUsed()
+        ' The window still answers a click, which comes through its message loop.
+        main.BeginInvoke(New Action(AddressOf main.Button14.PerformClick))
+        Assert.True(Ui.WaitFor(Function() Forms.Form4.Visible, 10), "the main window no longer answers")
     End Sub
 
     <Fact>
-    Sub AutoUpdateOffersANewerProgram()
-        Serve("verDefinition.txt", "1")
+    Sub AutoUpdateUpdatesTheDefinitionOffersANewerProgramAndKeepsAnswering()
         Serve("xcode.txt", "5.1.0.0")
-        Child.Passed(Scenario("AutoUpdate"))
+        WithNewDefinition("AutoUpdate")
     End Sub
 
     Public Shared Sub AutoUpdateOffline()

@@ -24,8 +24,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Timer20_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer20.Tick
-        Dim th As New System.Threading.Thread(AddressOf gg)
-        th.Start()
+        gg()
     End Sub
     Sub gg()
         If My.Computer.Network.IsAvailable = True Then
