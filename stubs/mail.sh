@@ -6,8 +6,9 @@ here="$(cd "$(dirname "$0")" && pwd)"
 pidfile=/var/lib/suite-test-ca/smtp.pid
 # One server a machine: the one whose pid was recorded, from whichever checkout, goes; no other.
 if [ -f "$pidfile" ]; then
-  pid=$(cat "$pidfile"); rm -f "$pidfile"
+  pid=$(cat "$pidfile")
   if kill "$pid" 2>/dev/null; then while kill -0 "$pid" 2>/dev/null; do sleep 0.1; done; fi
+  rm -f "$pidfile"
 fi
 [ "${1:-start}" = stop ] && exit 0
 bash "$here/ca.sh" smtp.gmail.com

@@ -226,10 +226,14 @@ Public Class AntivirusTest
                    Dim main As Form1 = Started()
                    File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "listvir.txt"), vbNewLine & "0123456789ABCDEF0123456789ABCDEF")
                    main.RefreshToolStripMenuItem.PerformClick()
-                   Dim list = GetType(Form1).GetField("tlll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   Assert.True(Ui.WaitFor(Function() CType(list.GetValue(main), TextBox).Text.Contains("0123456789ABCDEF0123456789ABCDEF"), 5))
+                   Assert.True(Ui.WaitFor(Function() LoadedList(main).Contains("0123456789ABCDEF0123456789ABCDEF"), 5))
                End Sub)
     End Sub
+
+    ''' <summary>The virus list as the window holds it (tlll), which its scans match against.</summary>
+    Friend Shared Function LoadedList(main As Form1) As String
+        Return CType(GetType(Form1).GetField("tlll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), TextBox).Text
+    End Function
     ''' <summary>Child scenario: a running program's file whose hash is listed, as get_path lists it.</summary>
     Public Shared Sub RunningPrograms()
         Dim bad As String = Path.Combine(Child.NewFolder(), "bad.exe")

@@ -71,18 +71,18 @@ Public Class UpdateTest
     ''' <summary>Asserts that the definition is now 2 and that the main window's list, which its scans use, holds SAMPLE's hash.</summary>
     Private Shared Sub NewDefinitionIsUsed()
         Assert.Equal("2", RalviRio._0.My.MySettings.Default.verdef)
-        Dim list As TextBox = CType(GetType(Form1).GetField("tlll", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Forms.Form1), TextBox)
-        Assert.Contains(New XXProj.Form1().GetMD5(Environment.GetEnvironmentVariable("SAMPLE")), list.Text)
+        Assert.Contains(New XXProj.Form1().GetMD5(Environment.GetEnvironmentVariable("SAMPLE")), AntivirusTest.LoadedList(Forms.Form1))
     End Sub
 
     ''' <summary>Serves definition 2, which lists a new sample file; runs the scenario with it and checks the list was kept.</summary>
     Private Shared Sub WithNewDefinition(scenario As String)
         Dim sample As String = Path.Combine(Child.NewFolder(), "new.exe")
         File.WriteAllText(sample, "a virus of the new definition")
+        Dim hash As String = New XXProj.Form1().GetMD5(sample)
         Serve("verDefinition.txt", "2")
-        Serve("listvir.txt", vbNewLine & New XXProj.Form1().GetMD5(sample))
+        Serve("listvir.txt", vbNewLine & hash)
         Child.Passed(Child.RunApart("UpdateTest." & scenario, "SAMPLE", sample))
-        Assert.Contains(New XXProj.Form1().GetMD5(sample), File.ReadAllText(Beside("listvir.txt")))
+        Assert.Contains(hash, File.ReadAllText(Beside("listvir.txt")))
     End Sub
 
     Public Shared Sub NewDefinition()
