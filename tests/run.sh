@@ -1,9 +1,9 @@
 #!/usr/bin/env bash
 # Builds every part and runs the tests under Xvfb; start the stand-in servers first (README).
 # Under Mono the antivirus's scans touch its windows from worker threads, which Mono's WinForms
-# does not guard: now and then one run of them stalls or ends the process. The tests that failed
-# (all of them, if the run ended early) run once more, in a new process; a test fails when it
-# fails both times.
+# does not guard: now and then a scan stalls, or memory is corrupted and the test process ends.
+# The tests that failed (all of them, if the run ended early) run once more, in a new process; a
+# test fails when it fails both times.
 set -uo pipefail
 cd "$(dirname "$0")/.."
 run() {
@@ -15,16 +15,18 @@ count() { grep -E '(Passed|Failed)!' "$log" | tail -1 | sed -E 's/.*Failed: *([0
 dotnet build tests/Tests.vbproj || exit 1
 log=/tmp/test.log
 run --no-build
-if ! read -r failed passed < <(count); then
+if grep -q "Test Run Aborted" "$log" || ! read -r failed passed < <(count); then
     echo "the run ended early; running every test again, in a new process"
     log=/tmp/test-again.log
     run --no-build
+    grep -q "Test Run Aborted" "$log" && { echo "the tests ended early again"; exit 1; }
     read -r failed passed < <(count) || { echo "the tests did not run"; exit 1; }
 elif [ "$failed" -gt 0 ]; then
     filter=$(grep -oP '^\s+Failed \KTests\.\S+' "$log" | sort -u | sed 's/^/FullyQualifiedName=/' | paste -sd'|')
     echo "running again, in a new process: ${filter//FullyQualifiedName=/}"
     log=/tmp/test-again.log
     run --no-build --filter "$filter"
+    grep -q "Test Run Aborted" "$log" && { echo "the tests ended early again"; exit 1; }
     read -r failed again < <(count) || { echo "the tests did not run again"; exit 1; }
     passed=$((passed + again))
 fi
