@@ -20,6 +20,7 @@ Module Ui
         SyncLock work
             If uiThread Is Nothing Then
                 uiThread = New Thread(Sub()
+                                          KeepPostedWork()
                                           For Each item As Action In work.GetConsumingEnumerable()
                                               item()
                                           Next
@@ -42,6 +43,22 @@ Module Ui
             done.Wait()
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono, work posted to the WinForms synchronization context (a BackgroundWorker's or a
+    ''' WebClient's completion) runs on the thread of one control that it keeps, made by the first
+    ''' thread of the process that made a control. When that was another thread (seen: a thread-pool
+    ''' thread of the test runner, which runs no message loop), such work never ran, and a custom
+    ''' scan's indexing never ended; the context's control is then made here, as on a program's
+    ''' main thread.
+    ''' </summary>
+    Private Sub KeepPostedWork()
+        Dim field As FieldInfo = GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.NonPublic Or BindingFlags.Static)
+        If Not CType(field.GetValue(Nothing), Control).InvokeRequired Then Return
+        Dim own As New Control()
+        own.CreateControl()
+        field.SetValue(Nothing, own)
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Builds every part and runs the tests under Xvfb; start the stand-in servers first (README).
 # Under Mono the antivirus's scans touch its windows from worker threads, which Mono's WinForms
-# does not guard: now and then a scan stalls, or memory is corrupted and the test process ends.
+# does not guard: now and then a dialog breaks, or memory is corrupted and the test process ends.
 # The tests that failed (all of them, if the run ended early) run once more, in a new process; a
 # test fails when it fails both times.
 set -uo pipefail
