@@ -15,20 +15,21 @@ count() { grep -E '(Passed|Failed)!' "$log" | tail -1 | sed -E 's/.*Failed: *([0
 dotnet build tests/Tests.vbproj || exit 1
 log=/tmp/test.log
 run --no-build
+again=no
 if grep -q "Test Run Aborted" "$log" || ! read -r failed passed < <(count); then
     echo "the run ended early; running every test again, in a new process"
-    log=/tmp/test-again.log
-    run --no-build
-    grep -q "Test Run Aborted" "$log" && { echo "the tests ended early again"; exit 1; }
-    read -r failed passed < <(count) || { echo "the tests did not run"; exit 1; }
+    again=yes rerun=() passed=0
 elif [ "$failed" -gt 0 ]; then
     filter=$(grep -oP '^\s+Failed \KTests\.\S+' "$log" | sort -u | sed 's/^/FullyQualifiedName=/' | paste -sd'|')
     echo "running again, in a new process: ${filter//FullyQualifiedName=/}"
+    again=yes rerun=(--filter "$filter")
+fi
+if [ "$again" = yes ]; then
     log=/tmp/test-again.log
-    run --no-build --filter "$filter"
+    run --no-build "${rerun[@]}"
     grep -q "Test Run Aborted" "$log" && { echo "the tests ended early again"; exit 1; }
-    read -r failed again < <(count) || { echo "the tests did not run again"; exit 1; }
-    passed=$((passed + again))
+    read -r failed more < <(count) || { echo "the tests did not run again"; exit 1; }
+    passed=$((passed + more))
 fi
 echo "tests: $passed passed, $failed failed"
 [ "$failed" -eq 0 ]
