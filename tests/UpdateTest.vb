@@ -123,9 +123,18 @@ Public Class UpdateTest
 
     Public Shared Sub AutoUpdate()
         Dim main As Form1 = LicensedTest.Opened()
+        ' One connection at a time: the definition check ends before the program check, so the
+        ' download window is open under the program's question when its download ends.
+        Net.ServicePointManager.FindServicePoint(New Uri("http://updates.example/")).ConnectionLimit = 1
         Dim shown = Ui.Answer({"OK", "No"}, Sub() Tick(main.Timer20))
         Assert.Equal({"The definition has been updated to version 2.", "Update version available, do you want to udpdate now?"}, shown)
         NewDefinitionIsUsed()
+        Assert.False(Forms.Form9.Visible, "the finished download window stays open")
+        ' The next definition update downloads again.
+        Serve("verDefinition.txt", "3")
+        AntivirusTest.ClickLink(main.LinkLabel4)
+        shown = Ui.Answer({"Yes", "OK"}, Sub() Forms.Form7.Button1.PerformClick())
+        Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 3."}, shown)
         ' The window still answers a click, which comes through its message loop.
         main.BeginInvoke(New Action(AddressOf main.Button14.PerformClick))
         Assert.True(Ui.WaitFor(Function() Forms.Form4.Visible, 10), "the main window no longer answers")

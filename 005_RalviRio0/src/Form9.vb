@@ -30,6 +30,9 @@ Public Class Form9
             Form1.dobled()
             MsgBox("The definition has been updated to version " & My.Settings.verdef & ".", MsgBoxStyle.Information)
         End If
+        ' Another open dialog (the program-update question) may have disabled the window, which
+        ' Mono then does not close; its next Show would skip the Load that downloads.
+        Me.Enabled = True
         Me.Close()
     End Sub
 End Class
