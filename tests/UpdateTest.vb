@@ -62,9 +62,14 @@ Public Class UpdateTest
     ''' <summary>Opens the Update window of a registered copy and checks for a new definition.</summary>
     Private Shared Function CheckDefinition(answers() As String) As List(Of String)
         File.Delete(Beside("ver.txt"))
-        Dim main As Form1 = LicensedTest.Opened()
-        AntivirusTest.ClickLink(main.LinkLabel4)
-        Assert.Equal("Definition version: 1", Forms.Form7.Label1.Text)
+        LicensedTest.Opened()
+        Return CheckNow("1", answers)
+    End Function
+
+    ''' <summary>Opens the Update window, which shows the definition version, and checks for a new definition.</summary>
+    Private Shared Function CheckNow(version As String, answers() As String) As List(Of String)
+        AntivirusTest.ClickLink(Forms.Form1.LinkLabel4)
+        Assert.Equal("Definition version: " & version, Forms.Form7.Label1.Text)
         Return Ui.Answer(answers, Sub() Forms.Form7.Button1.PerformClick())
     End Function
 
@@ -132,8 +137,7 @@ Public Class UpdateTest
         Assert.False(Forms.Form9.Visible, "the finished download window stays open")
         ' The next definition update downloads again.
         Serve("verDefinition.txt", "3")
-        AntivirusTest.ClickLink(main.LinkLabel4)
-        shown = Ui.Answer({"Yes", "OK"}, Sub() Forms.Form7.Button1.PerformClick())
+        shown = CheckNow("2", {"Yes", "OK"})
         Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 3."}, shown)
         ' The window still answers a click, which comes through its message loop.
         main.BeginInvoke(New Action(AddressOf main.Button14.PerformClick))
