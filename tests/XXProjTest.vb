@@ -30,4 +30,21 @@ Public Class XXProjTest
                End Sub)
         Assert.Equal(vbNewLine & Md5Of(a) & vbNewLine & Md5Of(b), File.ReadAllText(list))
     End Sub
+
+    <Fact>
+    Sub AFileThatCannotBeReadIsReportedAndNotAdded()
+        Dim list As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "listvir.txt")
+        File.WriteAllText(list, "")
+        Dim locked As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Using held As New FileStream(locked, FileMode.Create, FileAccess.Write, FileShare.None)
+            Ui.Run(Sub()
+                       Dim form As New XXProj.Form1()
+                       form.Show()
+                       Dim shown = Ui.Answer({locked, "OK"}, Sub() form.Button1.PerformClick())
+                       Assert.Contains("Sharing violation", shown.Single())
+                       form.Close()
+                   End Sub)
+        End Using
+        Assert.Equal("", File.ReadAllText(list))
+    End Sub
 End Class

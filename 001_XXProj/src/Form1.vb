@@ -18,14 +18,14 @@ Public Class Form1
         Else
 
             lblPath.Text = OpenFileDialog1.FileName
-            Dim MyFile As New IO.FileInfo(OpenFileDialog1.FileName)
-            ' Size is shown in kilobytes to one decimal; 1536 bytes shows as 1.5 KB.
-            lblSize.Text = Math.Round(MyFile.Length / 1024, 1) & " KB"
-            lblAdded.Text = System.DateTime.Now.ToString
-            Dim filePath As String = OpenFileDialog1.FileName
-            Dim MD5SUM As String = GetMD5(OpenFileDialog1.FileName)
-
             Try
+                Dim MyFile As New IO.FileInfo(OpenFileDialog1.FileName)
+                ' Size is shown in kilobytes to one decimal; 1536 bytes shows as 1.5 KB.
+                lblSize.Text = Math.Round(MyFile.Length / 1024, 1) & " KB"
+                lblAdded.Text = System.DateTime.Now.ToString
+                Dim filePath As String = OpenFileDialog1.FileName
+                Dim MD5SUM As String = GetMD5(OpenFileDialog1.FileName)
+
                 Dim writer As System.IO.StreamWriter
                 writer = New StreamWriter(My.Application.Info.DirectoryPath & "\listvir.txt", True)
 
