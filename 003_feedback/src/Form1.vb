@@ -6,7 +6,7 @@ Public Class Form1
         SmtpServer.Host = "smtp.gmail.com" 'Gmail SMTP Server Outgoing
         SmtpServer.Port = 587 ' Gmail port
         SmtpServer.EnableSsl = True
-        Dim Credential As Net.NetworkCredential = New Net.NetworkCredential("sender@mail.example", "PASSWORD_PLACEHOLDER")
+        Dim Credential As Net.NetworkCredential = New Net.NetworkCredential("sender@mail.example", My.Settings.SmtpPassword)
         SmtpServer.Credentials = Credential
         SmtpServer.DeliveryMethod = SmtpDeliveryMethod.Network
         ' TextBox2 (name) fills the subject and TextBox1 the body. An empty name still sends.

@@ -24,7 +24,7 @@ Public Class Form1
         ' with STARTTLS.
         smtp.Port = 587
         smtp.EnableSsl = True
-        Dim Cred As New NetworkCredential("sender@mailbox.example", "YOUR_SMTP_PASSWORD")
+        Dim Cred As New NetworkCredential("sender@mailbox.example", My.Settings.SmtpPassword)
         smtp.Credentials = Cred
         smtp.DeliveryMethod = SmtpDeliveryMethod.Network
 

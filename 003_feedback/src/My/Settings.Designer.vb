@@ -39,6 +39,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ' The mail account's password comes from the program's .exe.config, where it is installed,
+        ' and is not built into the program.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property SmtpPassword() As String
+            Get
+                Return CType(Me("SmtpPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
