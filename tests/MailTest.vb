@@ -12,15 +12,16 @@ Public Class MailTest
         Ui.Answer({"OK"}, Sub() form.Button1.PerformClick())
     End Sub
 
-    ''' <summary>Child scenario: picks the file FILE, comments TOKEN, then Submit Now.</summary>
+    ''' <summary>Child scenario: picks the file FILE (none when it is empty), comments TOKEN, then Submit Now.</summary>
     Public Shared Sub Submit()
         Dim form As New mail.Form1()
         form.Show()
-        Ui.Answer({Environment.GetEnvironmentVariable("FILE"), "OK"}, Sub()
-                                                                          form.btn_browse.PerformClick()
-                                                                          form.TextBox1.Text = Environment.GetEnvironmentVariable("TOKEN")
-                                                                          form.Button1.PerformClick()
-                                                                      End Sub)
+        Dim chosen As String = Environment.GetEnvironmentVariable("FILE")
+        Ui.Answer({chosen, "OK"}.Where(Function(a) a <> ""), Sub()
+                                                                 If chosen <> "" Then form.btn_browse.PerformClick()
+                                                                 form.TextBox1.Text = Environment.GetEnvironmentVariable("TOKEN")
+                                                                 form.Button1.PerformClick()
+                                                             End Sub)
     End Sub
 
     ''' <summary>The message the server kept whose text holds token, or Nothing.</summary>
@@ -48,6 +49,13 @@ Public Class MailTest
         Assert.Contains("Subject: New virus submit from user", message)
         Assert.Contains("name=sample.bin", message)
         Assert.Contains(Convert.ToBase64String({77, 90, 144, 0}), message)
+    End Sub
+
+    <Fact>
+    Sub SubmittingWithNoFileChosenShowsTheErrorAndSendsNothing()
+        Dim token As String = Guid.NewGuid().ToString()
+        Assert.Contains("Please try again later.", Child.Run("MailTest.Submit", "TOKEN", token, "FILE", ""))
+        Assert.Null(Received(token))
     End Sub
 
     <Fact>

@@ -29,15 +29,17 @@ Public Class Form1
         smtp.DeliveryMethod = SmtpDeliveryMethod.Network
 
         Dim SMTP_MSG As New MailMessage(("sender@mailbox.example"), ("samples@lab.example"), "New virus submit from user", TextBox1.Text)
-        Dim file As New Attachment(OpenFileDialog1.FileName)
-        SMTP_MSG.Attachments.Add(file)
 
         ' IsAvailable only reports a connected network adapter, not that the mail host is
-        ' reachable. Failures from Send are handled by the Catch below.
+        ' reachable. Failures from attaching the file (none chosen) and from Send are handled by
+        ' the Catch below.
         If My.Computer.Network.IsAvailable = True Then
             Try
-                smtp.Send(SMTP_MSG)
+                Dim file As New Attachment(OpenFileDialog1.FileName)
+                SMTP_MSG.Attachments.Add(file)
                 lbl_status.Visible = True
+                lbl_status.Refresh()
+                smtp.Send(SMTP_MSG)
                 ' 64 is the Information icon style, and 48 below is Exclamation.
                 MsgBox("The file has been submitted to CalteTix!", 64 + 0 + 0, "Success")
                 End
