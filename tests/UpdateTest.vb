@@ -112,7 +112,7 @@ Public Class UpdateTest
 
     <Fact>
     Sub TheSameDefinitionIsUpToDate()
-        Serve("verDefinition.txt", "1")
+        Serve("verDefinition.txt", "1" & vbNewLine)
         Child.Passed(Scenario("SameDefinition"))
     End Sub
 
@@ -135,10 +135,14 @@ Public Class UpdateTest
         Assert.Equal({"The definition has been updated to version 2.", "Update version available, do you want to udpdate now?"}, shown)
         NewDefinitionIsUsed()
         Assert.False(Forms.Form9.Visible, "the finished download window stays open")
-        ' The next definition update downloads again.
-        Serve("verDefinition.txt", "3")
+        ' The same definition, with a line end after it, is not downloaded again.
+        Serve("verDefinition.txt", "2" & vbNewLine)
+        shown = Ui.Answer({"No"}, Sub() Tick(main.Timer20))
+        Assert.Equal({"Update version available, do you want to udpdate now?"}, shown)
+        ' The next definition update downloads again; 10 is newer than 2.
+        Serve("verDefinition.txt", "10")
         shown = CheckNow("2", {"Yes", "OK"})
-        Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 3."}, shown)
+        Assert.Equal({"Update available, do you want to udpdate now?", "The definition has been updated to version 10."}, shown)
         ' The window still answers a click, which comes through its message loop.
         main.BeginInvoke(New Action(AddressOf main.Button14.PerformClick))
         Assert.True(Ui.WaitFor(Function() Forms.Form4.Visible, 10), "the main window no longer answers")
@@ -146,7 +150,8 @@ Public Class UpdateTest
 
     <Fact>
     Sub AutoUpdateUpdatesTheDefinitionOffersANewerProgramAndKeepsAnswering()
-        Serve("xcode.txt", "5.1.0.0")
+        ' Newer than the program's 5.0.0.2.
+        Serve("xcode.txt", "10.0.0.0")
         WithNewDefinition("AutoUpdate")
     End Sub
 
@@ -167,7 +172,18 @@ Public Class UpdateTest
     ''' <summary>Child scenario: the program update from LinkLabel5, saved where SAVE says; it ends the program.</summary>
     Public Shared Sub ProgramUpdate()
         Dim main As Form1 = AntivirusTest.Started()
-        Ui.Answer({Environment.GetEnvironmentVariable("SAVE"), "OK", "OK"}, Sub() AntivirusTest.ClickLink(main.LinkLabel5))
+        Ui.Answer({Environment.GetEnvironmentVariable("SAVE"), "OK"}, Sub() AntivirusTest.ClickLink(main.LinkLabel5))
+    End Sub
+
+    ''' <summary>Child scenario: the program update, cancelled while it downloads; then the time the download takes.</summary>
+    Public Shared Sub ProgramUpdateCancelled()
+        Dim main As Form1 = AntivirusTest.Started()
+        Ui.Answer({Environment.GetEnvironmentVariable("SAVE"), "OK"}, Sub()
+                                                                         AntivirusTest.ClickLink(main.LinkLabel5)
+                                                                         Forms.Form10.Button1.PerformClick()
+                                                                     End Sub)
+        Assert.False(Forms.Form10.Visible)
+        Ui.Settle(6000)
     End Sub
 
     <Fact>
@@ -181,11 +197,27 @@ Public Class UpdateTest
     End Sub
 
     <Fact>
-    Sub WithTheServerStoppedTheProgramUpdateAsksToInstallByHand()
+    Sub ACancelledProgramUpdateStartsNothing()
+        ' Served at 1 KB a second (stubs/nginx.conf), the download takes about three seconds.
+        Serve("xea.exe", New String("x"c, 3000))
+        Serve("slow", "")
+        Try
+            Dim saved As String = Path.Combine(Child.NewFolder(), "xea.exe")
+            Dim output As String = Child.RunApart("UpdateTest.ProgramUpdateCancelled", "SAVE", saved)
+            Assert.DoesNotContain("Download setup complete!", output)
+            Child.Passed(output)
+        Finally
+            File.Delete(Path.Combine(Child.Repo, "stubs", "run", "www", "slow"))
+        End Try
+    End Sub
+
+    <Fact>
+    Sub WithTheServerStoppedTheProgramUpdateShowsTheErrorAndStartsNothing()
         Child.Stub("web.sh", "stop")
         Try
             Dim output As String = Child.RunApart("UpdateTest.ProgramUpdate", "SAVE", Path.Combine(Child.NewFolder(), "xea.exe"))
-            Assert.Contains("Please start installation process manually!", output)
+            Assert.Contains("message: Error: ConnectFailure (Connection refused)", output)
+            Assert.DoesNotContain("Download setup complete!", output)
         Finally
             Child.Stub("web.sh")
         End Try

@@ -7,6 +7,7 @@ Public Class Form10
         Dim msg As MsgBoxResult
         msg = MsgBox("Are you sure want to cancel?", MsgBoxStyle.OkCancel)
         If msg = MsgBoxResult.Ok Then
+            download.CancelAsync()
             Form1.inola()
             Me.Close()
         Else : Exit Sub
@@ -30,7 +31,7 @@ Public Class Form10
                 Form1.LinkLabel4.Enabled = True
             Else
                 Dim downloaded As String = SaveFileDialog1.FileName
-                download.DownloadFileAsync(New Uri("http://downloads.example/xea.exe"), downloaded)
+                download.DownloadFileAsync(New Uri("https://downloads.example/xea.exe"), downloaded)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR12X")
@@ -56,6 +57,14 @@ Public Class Form10
     End Sub
 
     Private Sub download_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        ' A cancelled or failed download is not the installer: nothing is started.
+        If e.Cancelled Then Exit Sub
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+            Form1.inola()
+            Me.Close()
+            Exit Sub
+        End If
         MsgBox("Download setup complete! This application will shutdown and starting installation process.", MsgBoxStyle.Information)
         Try
             Dim selp As New Process
