@@ -179,7 +179,7 @@ Public Class LicensedTest
         Assert.Equal("Danger", main.NotifyIcon1.BalloonTipTitle)
         Array.ForEach(Logs, AddressOf File.Delete)
         main.CheckBox3.Checked = False
-        Assert.True(Recorded("netsh.exe Firewall set opmode enable"))
+        Assert.True(Recorded("netsh.exe Firewall set opmode disable"))
         main.CheckBox4.Checked = False
         Assert.Equal("off", settings.auto_update)
         Assert.False(main.Timer20.Enabled)
@@ -352,6 +352,14 @@ Public Class LicensedTest
         Ui.Answer({"OK"}, Sub() main.Button15.PerformClick())
         ' Timer10, which the registered start runs, enables Remove All while threats are listed.
         Assert.True(Ui.WaitFor(Function() main.Button22.Enabled, 5))
+        ' A file that cannot be deleted (immutable, which stops root too) stops the removal and stays listed.
+        Dim attribute = Sub(flag As String) Process.Start("chattr", flag & " " & bad(1)).WaitForExit()
+        attribute("+i")
+        Dim shown = Ui.Answer({"OK"}, Sub() main.Button22.PerformClick())
+        attribute("-i")
+        Assert.Contains("denied", shown.Single())
+        Assert.Contains(bad(1), main.ListBox4.Items.Cast(Of String))
+        Assert.True(File.Exists(bad(1)))
         Assert.Equal({"All threat(s) was REMOVED sucessfully!"}, Ui.Answer({"OK"}, Sub() main.Button22.PerformClick()))
         Assert.False(File.Exists(bad(0)) Or File.Exists(bad(1)))
     End Sub

@@ -282,13 +282,12 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Each tick moves to the next file and starts a new thread to hash it. On the last item the
-    ''' increment throws and is ignored, so that item is scanned again until the progress bar
-    ''' reaches its maximum.
+    ''' Each tick moves to the next file and hashes it, on the UI thread that owns the lists and
+    ''' bars it reads and fills. On the last item the increment throws and is ignored, so that item
+    ''' is scanned again until the progress bar reaches its maximum.
     ''' </summary>
     Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
 
-        Dim thread2 As New System.Threading.Thread(AddressOf Me.smart_scan)
         Try
             ListBox7.SelectedIndex += 1
 
@@ -296,7 +295,7 @@ Partial Public Class Form1
 
         End Try
 
-        thread2.Start()
+        smart_scan()
     End Sub
     Sub smart_scan()
         Dim fullcustompath As String
@@ -317,35 +316,36 @@ Partial Public Class Form1
 
             Dim md5 As New MD5CryptoServiceProvider
             Try
-                Dim filestream As New FileStream( _
+                Using filestream As New FileStream( _
             fullcustompath, _
             FileMode.Open, _
             FileAccess.Read, _
             FileShare.Read)
-                ' A file that cannot be opened or read throws here. It is counted in the progress
-                ' but never flagged.
-                md5.ComputeHash(filestream)
-                Dim Checksum() As Byte = md5.Hash
+                    ' A file that cannot be opened or read throws here. It is counted in the progress
+                    ' but never flagged.
+                    md5.ComputeHash(filestream)
+                    Dim Checksum() As Byte = md5.Hash
 
-                Dim sb As StringBuilder = New StringBuilder
+                    Dim sb As StringBuilder = New StringBuilder
 
-                For Each singlebyte As Byte In Checksum
-                    ' Each byte becomes two uppercase hex digits, for example 0x0A, 0xFF gives
-                    ' "0AFF", so an MD5 gives 32 characters.
-                    sb.Append(String.Format("{0:X2}", singlebyte))
-                Next
-                ' This is a substring test on the whole list text and is case sensitive, so
-                ' entries must be uppercase hex.
-                If tlll.Text.Contains(sb.ToString) Then
-
-
-                    ListBox5.Items.Add(fullcustompath)
-                    Button17.Enabled = True
-                    PictureBox6.Visible = False
+                    For Each singlebyte As Byte In Checksum
+                        ' Each byte becomes two uppercase hex digits, for example 0x0A, 0xFF gives
+                        ' "0AFF", so an MD5 gives 32 characters.
+                        sb.Append(String.Format("{0:X2}", singlebyte))
+                    Next
+                    ' This is a substring test on the whole list text and is case sensitive, so
+                    ' entries must be uppercase hex.
+                    If tlll.Text.Contains(sb.ToString) Then
 
 
-                    Return
-                End If
+                        ListBox5.Items.Add(fullcustompath)
+                        Button17.Enabled = True
+                        PictureBox6.Visible = False
+
+
+                        Return
+                    End If
+                End Using
             Catch ex As Exception
 
             End Try

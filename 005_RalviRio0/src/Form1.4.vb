@@ -80,9 +80,12 @@ Partial Public Class Form1
                 Try
                     Kill(ListBox5.SelectedItem.ToString)
                 Catch ex As Exception
+                    If IO.File.Exists(CStr(ListBox5.SelectedItem)) Then
+                        ' A file that could not be deleted stays listed, and the reason is shown.
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
                 End Try
-                ' The entry leaves the list whether or not Kill succeeded, because its errors are
-                ' swallowed.
                 ListBox5.Items.Remove(ListBox5.SelectedItem)
                 ProgressBar7.Value = 0
                 Label16.Text = ProgressBar7.Value & "%"
@@ -124,7 +127,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Removing the selected entry clears the selection to -1, so the increment selects index 0 on
     ''' the next tick. If the increment runs past the end it is swallowed and the current selection
-    ''' is used. Either way the list shrinks by one per tick.
+    ''' is used. Either way the list shrinks by one per tick, until a file that is still there cannot
+    ''' be deleted: the removal then stops with the reason.
     ''' </summary>
     Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer6.Tick
 
@@ -144,6 +148,12 @@ Partial Public Class Form1
             Try
                 Kill(ListBox5.SelectedItem)
             Catch ex As Exception
+                If IO.File.Exists(CStr(ListBox5.SelectedItem)) Then
+                    ' A file that could not be deleted stays listed; the removal stops with the reason.
+                    Timer6.Stop()
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
             End Try
             Try
                 ListBox5.Items.Remove(ListBox5.SelectedItem)
@@ -319,6 +329,11 @@ Partial Public Class Form1
                 Try
                     Kill(ListBox4.SelectedItem)
                 Catch ex As Exception
+                    If IO.File.Exists(CStr(ListBox4.SelectedItem)) Then
+                        ' A file that could not be deleted stays listed, and the reason is shown.
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
                 End Try
                 ListBox4.Items.Remove(ListBox4.SelectedItem)
                 Label31.Text = ListBox4.Items.Count

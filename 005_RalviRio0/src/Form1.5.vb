@@ -11,8 +11,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Deletes one listed threat per tick. Each step has its own Try, so a failure in one step does
-    ''' not stop the steps after it. An entry is dropped from the list even when its file could not
-    ''' be deleted.
+    ''' not stop the steps after it. A file that is still there but could not be deleted stops the
+    ''' removal with the reason and stays listed.
     ''' </summary>
     Private Sub Timer7_Tick(sender As Object, e As EventArgs) Handles Timer7.Tick
         If Me.ListBox4.Items.Count <> 0 Then
@@ -33,6 +33,11 @@ Partial Public Class Form1
             Try
                 Kill(ListBox4.SelectedItem)
             Catch ex As Exception
+                If IO.File.Exists(CStr(ListBox4.SelectedItem)) Then
+                    Timer7.Stop()
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
             End Try
             Try
                 ListBox4.Items.Remove(ListBox4.SelectedItem)
@@ -59,19 +64,18 @@ Partial Public Class Form1
 
     End Sub
     Private Sub Timer13_Tick(sender As Object, e As EventArgs) Handles Timer13.Tick
-        Dim ccct As New Thread(AddressOf custom_scan)
         Try
-            ' The selection moves on the UI thread before the worker starts, so custom_scan reads
-            ' the next file. Past the last item this throws and the selection stays where it was.
+            ' The selection moves before custom_scan reads it, so it reads the next file. Past the
+            ' last item this throws and the selection stays where it was.
             Me.ListBox9.SelectedIndex += 1
         Catch ex As Exception
 
         End Try
-        ccct.Start()
+        custom_scan()
     End Sub
     ''' <summary>
-    ''' Runs on its own thread for one file per Timer13 tick. It reads the file that the tick
-    ''' selected just before starting the thread.
+    ''' Runs on the UI thread for one file per Timer13 tick. It reads the file that the tick has
+    ''' just selected.
     ''' </summary>
     Sub custom_scan()
         Dim target As String = ListBox9.SelectedItem
@@ -219,6 +223,7 @@ Partial Public Class Form1
                 Dim rkk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey(keyRoot, True)
                 ' Passing False means a missing value raises no error.
                 rkk.DeleteValue("EXAPP7", False)
+                rkk.Close()
                 NotifyIcon1.BalloonTipIcon = ToolTipIcon.Error
                 NotifyIcon1.BalloonTipTitle = "Danger"
                 NotifyIcon1.BalloonTipText = "This application doesn't start on startup, your computer will not protected!"
@@ -272,11 +277,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reads update.txt and warns when its text sorts after the running version string.
+    ''' Reads update.txt and warns when the version it holds is newer than the running one.
     ''' </summary>
     Private Sub httpclient_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles httpclient.DownloadFileCompleted
         Dim definist_verned As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\update.txt")
-        If definist_verned > My.Application.Info.Version.ToString Then
+        If New Version(definist_verned) > My.Application.Info.Version Then
             MsgBox("This application is out of date, please CHECK FOR UPDATE Now!", MsgBoxStyle.Exclamation, "Information")
         End If
     End Sub
@@ -298,7 +303,7 @@ Partial Public Class Form1
         Else
             Dim p As System.Diagnostics.Process = New System.Diagnostics.Process()
             Const fileApp As String = "netsh.exe"
-            p.StartInfo.Arguments = "Firewall set opmode enable"
+            p.StartInfo.Arguments = "Firewall set opmode disable"
             p.StartInfo.FileName = fileApp
             p.StartInfo.UseShellExecute = False
             p.StartInfo.RedirectStandardOutput = True
@@ -528,7 +533,7 @@ Partial Public Class Form1
         Form9.Show()
     End Sub
     ''' <summary>
-    ''' The downloaded ver.txt is compared as text with My.Settings.verdef. Only a larger value
+    ''' The downloaded ver.txt is compared as a number with My.Settings.verdef. Only a larger value
     ''' offers Form9.
     ''' </summary>
     Private Sub ws_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs)
@@ -542,7 +547,7 @@ Partial Public Class Form1
             defPath = My.Application.Info.DirectoryPath & "\ver.txt"
             defRead = My.Computer.FileSystem.ReadAllText(defPath)
 
-            If curverdef < defRead Then
+            If Val(curverdef) < Val(defRead) Then
                 Dim u As MsgBoxResult =
                  MsgBox("Update available, do you want to udpdate now?", MsgBoxStyle.YesNo)
                 If u = MsgBoxResult.Yes Then

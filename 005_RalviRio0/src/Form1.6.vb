@@ -62,6 +62,7 @@ Partial Public Class Form1
     Private Sub ass_DownloadFileCompleted(ByVal sender As Object, _
      ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             Dim ver3 As String
             ver3 = My.Settings.verdef.ToString()
@@ -69,7 +70,7 @@ Partial Public Class Form1
             Dim network_ver3 As String
             network_ver3 = My.Application.Info.DirectoryPath & "\ver.txt"
             sourcever3 = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\ver.txt")
-            If ver3 < sourcever3 Then
+            If Val(ver3) < Val(sourcever3) Then
                 download_definition()
             End If
         Catch ex As Exception
@@ -95,6 +96,7 @@ Partial Public Class Form1
     Private Sub xanaxxa_DownloadFileCompleted(ByVal sender As Object, _
     ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             Dim ver As String
             ver = My.Application.Info.Version.ToString
@@ -102,7 +104,7 @@ Partial Public Class Form1
             Dim network_ver As String
             network_ver = My.Application.Info.DirectoryPath & "\versionav.txt"
             sourcever = My.Computer.FileSystem.ReadAllText(network_ver)
-            If ver < sourcever Then
+            If New Version(ver) < New Version(sourcever) Then
                 Dim msg2 As Microsoft.VisualBasic.MsgBoxResult
                 msg2 = MsgBox("Update version available, do you want to udpdate now?", MsgBoxStyle.YesNo)
                 If msg2 = MsgBoxResult.Yes Then
@@ -301,7 +303,6 @@ Partial Public Class Form1
             scanwin.Stop()
             lst_path.Items.Clear()
             proc_scan.Value = 0
-            asss.Abort()
         Else
             proc_scan.Value += 1
             Try
@@ -341,7 +342,6 @@ Partial Public Class Form1
 
     Private Sub scanwin_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scanwin.Tick
         proc_scan.Maximum = lst_path.Items.Count
-        asss = New System.Threading.Thread(AddressOf scan_winproc)
         Try
             lst_path.SelectedIndex += 1
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
 
         End Try
 
-        asss.Start()
+        scan_winproc()
     End Sub
 
     Sub dfgs()

@@ -214,7 +214,7 @@ Partial Public Class Form1
     ''' Windows reports DRIVE_NO_ROOT_DIR (1), which matches neither constant above.
     ''' </summary>
     Private Declare Function GetDriveType Lib "kernel32" Alias "GetDriveTypeA" _
-         (ByVal nDrive As String) As Long
+         (ByVal nDrive As String) As Integer
 
     ''' <summary>
     ''' lpBuffer must already hold at least nBufferLength characters. Windows fills it with
@@ -224,6 +224,6 @@ Partial Public Class Form1
     ''' size needed and the buffer is not filled.
     ''' </summary>
     Private Declare Function GetLogicalDriveStrings Lib "kernel32" Alias "GetLogicalDriveStringsA" _
-         (ByVal nBufferLength As Long, ByVal lpBuffer As String) As Long
+         (ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
 
 End Class

@@ -17,12 +17,13 @@ Public Class task_force
         runx("regedit.exe")
     End Sub
     ''' <summary>
-    ''' Launch errors are swallowed, so a missing program gives no message.
+    ''' A program that cannot be started, such as a missing one, gives a message with the reason.
     ''' </summary>
     Sub runx(type As String)
         Try
             Shell(type, AppWinStyle.NormalFocus)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
