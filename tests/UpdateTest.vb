@@ -50,7 +50,7 @@ Public Class UpdateTest
 
     <Fact>
     Sub CheckingTheNewsBoxShowsTheServedFeed()
-        Serve("feed.rtf", "CalteTix 5.1 is out")
+        Serve("feed.rtf", "{\rtf1\ansi CalteTix 5.1 is out\par}")
         Assert.Contains("news: CalteTix 5.1 is out", Scenario("NewsFeed"))
     End Sub
 

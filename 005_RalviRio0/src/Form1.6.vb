@@ -11,7 +11,7 @@ Partial Public Class Form1
 
             RichTextBox1.Clear()
 
-            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
+            RichTextBox1.Rtf = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
             Timer19.Start()
         Catch ex As Exception
             RichTextBox1.Text = "Error: " + ex.Message.ToString
