@@ -184,11 +184,6 @@ Partial Public Class Form1
     Dim MouseDownX As Integer
     Dim MouseDownY As Integer
     ''' <summary>
-    ''' Code running on this thread must use Invoke or BeginInvoke to touch any control on the form.
-    ''' </summary>
-    Dim asss As System.Threading.Thread
-
-    ''' <summary>
     ''' Passing -1 for both sizes asks Windows to trim the process working set as far as it can.
     ''' Pages are only moved out of RAM, and they fault back in when next used, so memory is not
     ''' freed.
