@@ -230,11 +230,11 @@ Public Class AntivirusTest
                End Sub)
     End Sub
 
-    ''' <summary>The virus list as the window holds it (tlll), which its scans match against.</summary>
+    ''' <summary>The virus list as the window holds it (virusList), which its scans match against.</summary>
     Friend Shared Function LoadedList(main As Form1) As String
-        Return CType(GetType(Form1).GetField("tlll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), TextBox).Text
+        Return CType(GetType(Form1).GetField("virusList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), TextBox).Text
     End Function
-    ''' <summary>Child scenario: a running program's file whose hash is listed, as get_path lists it.</summary>
+    ''' <summary>Child scenario: a running program's file whose hash is listed, as ListProcessPaths lists it.</summary>
     Public Shared Sub RunningPrograms()
         Dim bad As String = Path.Combine(Child.NewFolder(), "bad.exe")
         File.WriteAllText(bad, "running virus")

@@ -26,7 +26,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Call delay(ListBox4.SelectedItem.ToString)
+                Call KillProcessesOf(ListBox4.SelectedItem.ToString)
             Catch ex As Exception
             End Try
             Try
@@ -58,7 +58,7 @@ Partial Public Class Form1
             lblPercentofCustomScan.Text = "0%"
             custom_pause.Text = "Pause"
             custom_pause.Enabled = False
-            styart = True
+            startcustom = True
         End If
 
     End Sub
@@ -102,9 +102,9 @@ Partial Public Class Form1
                     ' 32-character string, for example 0x0A gives "0A".
                     hashStringBuilder.Append(String.Format("{0:X2}", hashByte))
                 Next
-                ' A match is a substring search over the whole text of tlll and is case-sensitive,
+                ' A match is a substring search over the whole text of virusList and is case-sensitive,
                 ' so threat entries must be written as uppercase hex to be found.
-                If tlll.Text.Contains(hashStringBuilder.ToString) Then
+                If virusList.Text.Contains(hashStringBuilder.ToString) Then
                     ListBox4.Items.Add(target)
                     Exit Sub
                 End If
@@ -114,9 +114,9 @@ Partial Public Class Form1
         Else
             Timer13.Stop()
             Timer19.Start()
-            Call f2()
+            Call CollectMemoryInBackground()
             save_memory.Interval = 50
-            Call f2()
+            Call CollectMemoryInBackground()
             custom_pause.Enabled = False
             Button15.Enabled = False
             Button11.Enabled = True
@@ -157,12 +157,12 @@ Partial Public Class Form1
         If msgbo = MsgBoxResult.Yes Then
             Timer19.Start()
             save_memory.Interval = 50
-            Call f2()
+            Call CollectMemoryInBackground()
             lblIndex.Visible = False
             lblCustomPause.Visible = False
             custom_pause.Text = "Pause"
             custom_pause.Enabled = False
-            styart = True
+            startcustom = True
             idxprog.Visible = False
             Custom.Text = ""
             Try
@@ -279,8 +279,8 @@ Partial Public Class Form1
     ''' Reads update.txt and warns when the version it holds is newer than the running one.
     ''' </summary>
     Private Sub httpclient_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles httpclient.DownloadFileCompleted
-        Dim definist_verned As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\update.txt")
-        If New Version(definist_verned) > My.Application.Info.Version Then
+        Dim latestVersion As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\update.txt")
+        If New Version(latestVersion) > My.Application.Info.Version Then
             MsgBox("This application is out of date, please CHECK FOR UPDATE Now!", MsgBoxStyle.Exclamation, "Information")
         End If
     End Sub
@@ -458,7 +458,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Records where the press landed inside the panel so that moves can be applied as offsets.
     ''' </summary>
-    Private Sub MDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsFormBeingDragged = True
             MouseDownX = e.X
@@ -562,14 +562,14 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub Timer19_Tick(sender As Object, e As EventArgs) Handles Timer19.Tick
-        xala()
+        UpdateNewsFeed()
     End Sub
 
     ''' <summary>
     ''' The timer is stopped first so ticks cannot start overlapping downloads. It restarts only on
     ''' the offline path, so the retry happens on the next tick.
     ''' </summary>
-    Sub xala()
+    Sub UpdateNewsFeed()
         Try
             Timer19.Stop()
             If Not My.Computer.Network.IsAvailable Then
@@ -579,11 +579,11 @@ Partial Public Class Form1
                 Timer19.Start()
                 Exit Sub
             End If
-            Dim fi As WebClient = New WebClient()
-            AddHandler fi.DownloadFileCompleted, AddressOf wa_DownloadFileCompleted
-            ' The feed is saved as feed.rtf next to the executable, and wa_DownloadFileCompleted
+            Dim feed As WebClient = New WebClient()
+            AddHandler feed.DownloadFileCompleted, AddressOf feed_DownloadFileCompleted
+            ' The feed is saved as feed.rtf next to the executable, and feed_DownloadFileCompleted
             ' handles it.
-            fi.DownloadFileAsync(New Uri("https://updates.example/feed.rtf"), My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
+            feed.DownloadFileAsync(New Uri("https://updates.example/feed.rtf"), My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
         Catch ex As Exception
             RichTextBox1.Text = "Error: " & ex.Message.ToString
         End Try

@@ -18,9 +18,9 @@ Partial Public Class Form1
         Response = MsgBox("Are you sure want to stop scanning process?", BoxStyle)
         If Response = MsgBoxResult.Ok Then
             Timer19.Start()
-            f2()
+            CollectMemoryInBackground()
             save_memory.Interval = 50
-            f2()
+            CollectMemoryInBackground()
             baruman.Stop()
             lblSmartPause.Visible = False
             Label30.Visible = False
@@ -68,15 +68,15 @@ Partial Public Class Form1
             Timer5.Stop()
             ProgressBar7.Value = 0
             If ListBox5.Items.Count <> 0 Then
-                Dim zdfdf As String
-                zdfdf = CStr(ListBox5.SelectedItem)
+                Dim selectedFile As String
+                selectedFile = CStr(ListBox5.SelectedItem)
                 Try
                     ' Read-only, hidden or system attributes are cleared first because Kill does
                     ' not delete a read-only file.
-                    SetAttr(zdfdf, Microsoft.VisualBasic.FileAttribute.Normal)
+                    SetAttr(selectedFile, Microsoft.VisualBasic.FileAttribute.Normal)
                 Catch ex As Exception
                 End Try
-                delay(zdfdf)
+                KillProcessesOf(selectedFile)
                 Try
                     Kill(ListBox5.SelectedItem.ToString)
                 Catch ex As Exception
@@ -142,7 +142,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                delay(ListBox5.SelectedItem.ToString)
+                KillProcessesOf(ListBox5.SelectedItem.ToString)
             Catch ex As Exception
             End Try
             Try
@@ -180,7 +180,7 @@ Partial Public Class Form1
             ' On Error Resume Next makes every remaining line run even if starting the helper
             ' fails, so the UI shows "Active" regardless.
             On Error Resume Next
-            inola()
+            StartProtection()
             Label22.Text = "Status: Active"
             Button20.Text = "Disable"
             PictureBox6.Visible = True
@@ -191,7 +191,7 @@ Partial Public Class Form1
             chkParental.CheckState = CheckState.Checked
         Else
             On Error Resume Next
-            dubber()
+            StopProtection()
             Label22.Text = "Status: Not Active"
             Button20.Text = "Enable"
             CheckBox3.CheckState = CheckState.Unchecked
@@ -201,13 +201,13 @@ Partial Public Class Form1
             chkParental.CheckState = CheckState.Unchecked
             NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
             PictureBox6.Hide()
-            ' Turning protection off still checks CheckBox2, so fax shows "NOT PROTECTED" rather
+            ' Turning protection off still checks CheckBox2, so UpdateStatus shows "NOT PROTECTED" rather
             ' than a mixed state.
             CheckBox2.Enabled = True
             CheckBox2.CheckState = CheckState.Checked
         End If
     End Sub
-    Public Sub inola()
+    Public Sub StartProtection()
         Try
             Dim myprocess As New Process()
             ' The helper executable must sit in the application directory; any failure to start it
@@ -218,7 +218,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Public Sub dubber()
+    Public Sub StopProtection()
         Try
             ' Process names are given without the ".exe" extension, as GetProcessesByName expects.
             killprocess("exapp")
@@ -317,15 +317,15 @@ Partial Public Class Form1
             ProgressBar6.Value = 0
             ListBox9.Items.Clear()
             If ListBox4.Items.Count <> 0 Then
-                Dim zdfdf As String
-                zdfdf = CStr(ListBox4.SelectedItem)
+                Dim selectedFile As String
+                selectedFile = CStr(ListBox4.SelectedItem)
                 Try
-                    SetAttr(zdfdf, Microsoft.VisualBasic.FileAttribute.Normal)
+                    SetAttr(selectedFile, Microsoft.VisualBasic.FileAttribute.Normal)
                 Catch ex As Exception
                 End Try
                 ' Unlike the other deletions, this call is outside a Try, so an error here is not
                 ' swallowed.
-                delay(ListBox4.SelectedItem.ToString)
+                KillProcessesOf(ListBox4.SelectedItem.ToString)
                 Try
                     Kill(ListBox4.SelectedItem)
                 Catch ex As Exception
@@ -350,7 +350,7 @@ Partial Public Class Form1
                 TabControl3.SelectTab(0)
                 custom_pause.Text = "Pause"
                 custom_pause.Enabled = False
-                styart = True 'disabled sceduled scan for pause button
+                startcustom = True 'disabled sceduled scan for pause button
             End If
         End If
 
@@ -373,7 +373,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
-        Dim x As New Threading.Thread(AddressOf dobled)
+        Dim x As New Threading.Thread(AddressOf LoadVirusList)
         x.Start()
         ContextMenuStrip2.Close()
     End Sub
@@ -403,7 +403,7 @@ Partial Public Class Form1
         If Response = MsgBoxResult.Yes Then
             NotifyIcon1.Visible = False
             My.Settings.Save()
-            dubber()
+            StopProtection()
             End
         End If
     End Sub
@@ -441,16 +441,16 @@ Partial Public Class Form1
         If Response = MsgBoxResult.Yes Then
             NotifyIcon1.Visible = False
             My.Settings.Save()
-            dubber()
+            StopProtection()
             End
         End If
     End Sub
     Private Sub Timer8_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer8.Tick
 
-        Dim m As New Threading.Thread(AddressOf fax)
+        Dim m As New Threading.Thread(AddressOf UpdateStatus)
         m.Start()
     End Sub
-    Public Sub fax()
+    Public Sub UpdateStatus()
         ' "PROTECTED" requires all of these at once: protection enabled, all four checkboxes
         ' checked and both threat lists empty. Any other combination falls to the branch below.
         If Button20.Text = "Disable" And CheckBox1.CheckState = CheckState.Checked And CheckBox2.CheckState = CheckState.Checked And CheckBox3.CheckState = CheckState.Checked And ListBox4.Items.Count = 0 And ListBox5.Items.Count = 0 And CheckBox4.CheckState = CheckState.Checked Then
@@ -503,10 +503,10 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Timer10_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer10.Tick
-        Dim s As New Threading.Thread(AddressOf t10)
+        Dim s As New Threading.Thread(AddressOf UpdateRemoveButtons)
         s.Start()
     End Sub
-    Public Sub t10()
+    Public Sub UpdateRemoveButtons()
         ' Delete buttons follow list contents, so they re-enable whenever new detections appear.
         If ListBox4.Items.Count > 0 Then
             Button22.Enabled = True
@@ -556,27 +556,27 @@ Partial Public Class Form1
     ''' A drive that is present but not ready is left out.
     ''' </summary>
     Public Function GetList() As String
-        Dim kk1 As String
-        Dim hh As String
-        For Each kkk As IO.DriveInfo In FileIO.FileSystem.Drives
-            If kkk.DriveType = IO.DriveType.Removable And kkk.IsReady = True Then
-                kk1 = kk1 & kkk.Name
+        Dim roots As String
+        Dim letters As String
+        For Each drive As IO.DriveInfo In FileIO.FileSystem.Drives
+            If drive.DriveType = IO.DriveType.Removable And drive.IsReady = True Then
+                roots = roots & drive.Name
             End If
         Next
-        hh = Replace(kk1, ":\", "")
-        Return hh
+        letters = Replace(roots, ":\", "")
+        Return letters
     End Function
     Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer11.Tick
         Dim scanusb As String = GetList()
         Dim i As Integer
-        ' Daftar holds the letters seen on the previous tick, so a change in the string means a
+        ' driveLetters holds the letters seen on the previous tick, so a change in the string means a
         ' drive was added or removed.
-        If Daftar <> scanusb Then
+        If driveLetters <> scanusb Then
             ' Each character is one drive letter. A letter not in the old string is a newly
             ' plugged drive and opens the removable-drive scan window. For example, old "E" and
             ' new "EF" adds "F:\".
             For i = 1 To Len(scanusb) ' run when plug new device
-                If InStr(Daftar, Mid(scanusb, i, 1)) = 0 Then
+                If InStr(driveLetters, Mid(scanusb, i, 1)) = 0 Then
                     ListBox8.Items.Add(Mid(scanusb, i, 1) & ":\")
                     ListBox8.SelectedIndex += 1
                     Removable_Drive_Scanning.Show()
@@ -585,14 +585,14 @@ Partial Public Class Form1
             Next
             ' Letters that vanished from the new string belong to unplugged drives, so their
             ' entries are removed.
-            For i = 1 To Len(Daftar)
-                If InStr(scanusb, Mid(Daftar, i, 1)) = 0 Then
-                    ListBox8.Items.Remove(Mid(Daftar, i, 1) & ":\")
+            For i = 1 To Len(driveLetters)
+                If InStr(scanusb, Mid(driveLetters, i, 1)) = 0 Then
+                    ListBox8.Items.Remove(Mid(driveLetters, i, 1) & ":\")
                 End If
             Next
             ' Storing the new string here prevents the same drive from triggering a scan on every
             ' tick.
-            Daftar = scanusb
+            driveLetters = scanusb
         End If
 
 

@@ -7,14 +7,14 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim open As New FolderBrowserDialog
-    Dim styart As Boolean = True
+    Dim startcustom As Boolean = True
     Dim startsmart As Boolean = True
     ''' <summary>
     ''' Filled once, when the form is constructed and before InitializeComponent runs.
     ''' </summary>
     Dim zata() As Process = Process.GetProcessesByName(My.Application.Info.DirectoryPath.ToString & "\xnlb")
 
-    Private tlll As New System.Windows.Forms.TextBox
+    Private virusList As New System.Windows.Forms.TextBox
     Private IsFormBeingDragged As Boolean = False
 
     Public Sub New()

@@ -18,7 +18,7 @@ Partial Public Class Form1
     ''' "C:\x\foo.exe" ends all processes named "foo". Any error, including one from a single Kill,
     ''' leaves the rest of the loop undone and is swallowed.
     ''' </summary>
-    Sub delay(ByVal path As String)
+    Sub KillProcessesOf(ByVal path As String)
         Try
             Dim strSplitPath As String = path
             Dim strProcessName As String = _
@@ -129,7 +129,7 @@ Partial Public Class Form1
             CheckBox3.Enabled = False
             CheckBox1.Enabled = False
             CheckBox4.Enabled = False
-            dubber()
+            StopProtection()
 
 
         End If
@@ -144,7 +144,7 @@ Partial Public Class Form1
         Label19.Visible = True
         stopcustomscan.Enabled = False
 
-        Daftar = GetList()
+        driveLetters = GetList()
 
         Me.Text = My.Application.Info.AssemblyName
         ProgressBar5.Visible = False
@@ -193,7 +193,7 @@ Partial Public Class Form1
 
         save_memory.Interval = 15000
         Timer19.Stop()
-        Dim thread As New System.Threading.Thread(AddressOf Me.get_path)
+        Dim thread As New System.Threading.Thread(AddressOf Me.ListProcessPaths)
         thread.Start()
         Try
             BackgroundWorker1.RunWorkerAsync()
@@ -213,8 +213,8 @@ Partial Public Class Form1
 
         End Try
 
-        Dim thread42 As New System.Threading.Thread(AddressOf Me.dobled)
-        thread42.Start()
+        Dim thread2 As New System.Threading.Thread(AddressOf Me.LoadVirusList)
+        thread2.Start()
 
 
         TabControl3.SelectTab(2)
@@ -230,18 +230,18 @@ Partial Public Class Form1
         scanwin.Start()
     End Sub
 
-    Sub dobled()
+    Sub LoadVirusList()
 
         read = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\listvir.txt")
-        tlll.Text = read
+        virusList.Text = read
 
     End Sub
 
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        Dim thread As New System.Threading.Thread(AddressOf Me.get_path)
+        Dim thread As New System.Threading.Thread(AddressOf Me.ListProcessPaths)
         thread.Start()
-        Dim thread2 As New System.Threading.Thread(AddressOf Me.dobled)
+        Dim thread2 As New System.Threading.Thread(AddressOf Me.LoadVirusList)
         thread2.Priority = ThreadPriority.Highest
         thread2.Start()
 
@@ -335,7 +335,7 @@ Partial Public Class Form1
                     Next
                     ' This is a substring test on the whole list text and is case sensitive, so
                     ' entries must be uppercase hex.
-                    If tlll.Text.Contains(sb.ToString) Then
+                    If virusList.Text.Contains(sb.ToString) Then
 
 
                         ListBox5.Items.Add(fullcustompath)
@@ -352,7 +352,7 @@ Partial Public Class Form1
         Else
             Timer5.Stop()
             Timer19.Start()
-            f2()
+            CollectMemoryInBackground()
 
             Button19.Enabled = False
             Button12.Enabled = True

@@ -3,7 +3,7 @@ Imports System.Net
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub wa_DownloadFileCompleted(ByVal sender As Object, _
+    Private Sub feed_DownloadFileCompleted(ByVal sender As Object, _
       ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
             ' A failed download may leave an empty file behind (Mono does): its error is the news.
@@ -24,9 +24,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Timer20_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer20.Tick
-        gg()
+        AutoCheckUpdates()
     End Sub
-    Sub gg()
+    Sub AutoCheckUpdates()
         If My.Computer.Network.IsAvailable = True Then
             autocheckdefinition()
             autocheckversion()
@@ -49,7 +49,7 @@ Partial Public Class Form1
 
 
         Dim ver3 As System.Net.WebClient = New System.Net.WebClient
-        AddHandler ver3.DownloadFileCompleted, AddressOf ass_DownloadFileCompleted
+        AddHandler ver3.DownloadFileCompleted, AddressOf autocheckdefinition_DownloadFileCompleted
         Dim sourcever3 As String
             sourcever3 = My.Settings.verdef
         Dim network_version3 As String
@@ -59,7 +59,7 @@ Partial Public Class Form1
 
         End Try
     End Sub
-    Private Sub ass_DownloadFileCompleted(ByVal sender As Object, _
+    Private Sub autocheckdefinition_DownloadFileCompleted(ByVal sender As Object, _
      ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
             If e.Error IsNot Nothing Then Throw e.Error
@@ -84,7 +84,7 @@ Partial Public Class Form1
 
 
             Dim ver As System.Net.WebClient = New System.Net.WebClient
-            AddHandler ver.DownloadFileCompleted, AddressOf xanaxxa_DownloadFileCompleted
+            AddHandler ver.DownloadFileCompleted, AddressOf autocheckversion_DownloadFileCompleted
             Dim network_version As String
             network_version = My.Application.Info.DirectoryPath & "\versionav.txt"
             ver.DownloadFileAsync(New Uri("http://updates.example/xcode.txt"), network_version)
@@ -93,7 +93,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub xanaxxa_DownloadFileCompleted(ByVal sender As Object, _
+    Private Sub autocheckversion_DownloadFileCompleted(ByVal sender As Object, _
     ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
             If e.Error IsNot Nothing Then Throw e.Error
@@ -189,24 +189,24 @@ Partial Public Class Form1
     End Sub
 
     Private Sub custom_pause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles custom_pause.Click
-        f2()
-        If styart = False Then
+        CollectMemoryInBackground()
+        If startcustom = False Then
             custom_pause.Enabled = True
             custom_pause.Text = "Pause"
             Timer13.Enabled = True
-            styart = True
+            startcustom = True
             lblCustomPause.Visible = False
         Else
             custom_pause.Enabled = True
             custom_pause.Text = "Resume"
             Timer13.Enabled = False
-            styart = False
+            startcustom = False
             lblCustomPause.Visible = True
         End If
     End Sub
 
     Private Sub smart_pause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smart_pause.Click
-        f2()
+        CollectMemoryInBackground()
         If startsmart = False Then
             smart_pause.Enabled = True
             smart_pause.Text = "Pause"
@@ -253,7 +253,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Sub aaaa()
+    Sub CollectMemory()
         Try
             System.GC.Collect()
             Dim procs As Process() = Process.GetProcessesByName("WELRANIX Evolution Antivirus")
@@ -265,8 +265,8 @@ Partial Public Class Form1
 
         End Try
     End Sub
-    Sub f2()
-        Dim th As New System.Threading.Thread(AddressOf aaaa)
+    Sub CollectMemoryInBackground()
+        Dim th As New System.Threading.Thread(AddressOf CollectMemory)
         th.Start()
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class Form1
         task_force.Show()
     End Sub
     Sub scan_winproc()
-        Dim paths As String
+        Dim path As String
 
         If proc_scan.Value = proc_scan.Maximum Then
             scanwin.Stop()
@@ -306,17 +306,17 @@ Partial Public Class Form1
         Else
             proc_scan.Value += 1
             Try
-                paths = lst_path.SelectedItem.ToString()
+                path = lst_path.SelectedItem.ToString()
             Catch ex As Exception
             End Try
             Try
-                Dim md5 As String = GetMD5(paths)
-                If tlll.Text.Contains(md5) Then
+                Dim md5 As String = GetMD5(path)
+                If virusList.Text.Contains(md5) Then
                     Try
-                        SetAttr(paths, FileAttribute.Normal)
-                        Call delay(paths)
+                        SetAttr(path, FileAttribute.Normal)
+                        Call KillProcessesOf(path)
                         Try
-                            Kill(paths)
+                            Kill(path)
                         Catch ex As Exception
                         End Try
                     Catch ex As Exception
@@ -327,12 +327,12 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Sub get_path()
-        For Each ss As Process In Process.GetProcesses
+    Sub ListProcessPaths()
+        For Each proc As Process In Process.GetProcesses
             Dim path As String
             Try
 
-                path = ss.Modules.Item(0).FileName
+                path = proc.Modules.Item(0).FileName
                 lst_path.Items.Add(path)
             Catch ex As Exception
 

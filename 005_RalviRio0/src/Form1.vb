@@ -161,7 +161,7 @@ Partial Public Class Form1
     ''' NullReferenceException.
     ''' </summary>
     Dim jack As SpeechLib.SpVoice
-    Dim Daftar As String
+    Dim driveLetters As String
 
 #Region "Variables"
     Private protection As Object

@@ -8,7 +8,7 @@ Public Class Form10
         msg = MsgBox("Are you sure want to cancel?", MsgBoxStyle.OkCancel)
         If msg = MsgBoxResult.Ok Then
             download.CancelAsync()
-            Form1.inola()
+            Form1.StartProtection()
             Me.Close()
         Else : Exit Sub
         End If
@@ -20,7 +20,7 @@ Public Class Form10
         SaveFileDialog1.Filter = "Aplication Files *.exe|*.exe"
 
         Try
-            Form1.dubber()
+            Form1.StopProtection()
             download = New WebClient()
             AddHandler download.DownloadProgressChanged, AddressOf download_DownloadProgresschanged
             AddHandler download.DownloadFileCompleted, AddressOf download_DownloadFileCompleted
@@ -61,7 +61,7 @@ Public Class Form10
         If e.Cancelled Then Exit Sub
         If e.Error IsNot Nothing Then
             MsgBox(e.Error.Message, MsgBoxStyle.Critical)
-            Form1.inola()
+            Form1.StartProtection()
             Me.Close()
             Exit Sub
         End If

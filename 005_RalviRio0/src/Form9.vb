@@ -27,7 +27,7 @@ Public Class Form9
         Else
             My.Settings.verdef = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\ver.txt").Trim()
             My.Settings.Save()
-            Form1.dobled()
+            Form1.LoadVirusList()
             MsgBox("The definition has been updated to version " & My.Settings.verdef & ".", MsgBoxStyle.Information)
         End If
         ' Another open dialog (the program-update question) may have disabled the window, which

@@ -34,7 +34,7 @@ Public Class Removable_Drive_Scanning
                 SetAttr(file, FileAttribute.Normal)
             Catch ex As Exception
             End Try
-            Form1.delay(file)
+            Form1.KillProcessesOf(file)
             Try
                 Kill(file)
             Catch ex As Exception

@@ -14,7 +14,7 @@ Public Class deleter
         If MsgBox("Delete " & TextBox1.Text & "?", MsgBoxStyle.YesNo, "File Deleter") = MsgBoxResult.Yes Then
             Try
                 SetAttr(TextBox1.Text, FileAttribute.Normal)
-                Form1.delay(TextBox1.Text)
+                Form1.KillProcessesOf(TextBox1.Text)
                 Kill(TextBox1.Text)
                 MsgBox("The file has been deleted.", MsgBoxStyle.Information, "File Deleter")
                 TextBox1.Text = ""

@@ -3,7 +3,7 @@ Public Class mini_form_of_FullScan
         Me.Close()
     End Sub
 
-    Private Sub Form8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mini_form_of_FullScan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 

@@ -87,7 +87,7 @@ Public Class superxana
 
                 Form1.CheckBox3.CheckState = Windows.Forms.CheckState.Checked
 
-                Form1.inola()
+                Form1.StartProtection()
 
                 Form1.Timer10.Start()
 

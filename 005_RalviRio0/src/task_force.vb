@@ -3,54 +3,54 @@
 ''' when the registry write fails.
 ''' </summary>
 Public Class task_force
-    Dim asdf As String = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
-    Dim asdf2 As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
+    Dim systemPolicies As String = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
+    Dim explorerPolicies As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Try
             ' OpenSubKey returns Nothing when the key is absent, so SetValue then throws and the
             ' catch skips it without creating the key.
-            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
-            DR.SetValue("DisableRegistryTools", 0)
-            DR.Close()
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(systemPolicies, True)
+            key.SetValue("DisableRegistryTools", 0)
+            key.Close()
         Catch ex As Exception
         End Try
-        runx("regedit.exe")
+        RunTool("regedit.exe")
     End Sub
     ''' <summary>
     ''' A program that cannot be started, such as a missing one, gives a message with the reason.
     ''' </summary>
-    Sub runx(type As String)
+    Sub RunTool(program As String)
         Try
-            Shell(type, AppWinStyle.NormalFocus)
+            Shell(program, AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Try
-            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
-            DR.SetValue("DisableCMD", 0)
-            DR.Close()
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(systemPolicies, True)
+            key.SetValue("DisableCMD", 0)
+            key.Close()
         Catch ex As Exception
         End Try
-        runx("cmd.exe")
+        RunTool("cmd.exe")
     End Sub
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         Try
-            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf, True)
-            DR.SetValue("DisableTaskMgr", 0)
-            DR.Close()
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(systemPolicies, True)
+            key.SetValue("DisableTaskMgr", 0)
+            key.Close()
         Catch ex As Exception
         End Try
-        runx("taskmgr.exe")
+        RunTool("taskmgr.exe")
     End Sub
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         Try
-            Dim DR As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(asdf2, True)
-            DR.SetValue("NoControlPanel", 0)
-            DR.Close()
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(explorerPolicies, True)
+            key.SetValue("NoControlPanel", 0)
+            key.Close()
         Catch ex As Exception
         End Try
-        runx("control.exe")
+        RunTool("control.exe")
     End Sub
 End Class

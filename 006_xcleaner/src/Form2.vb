@@ -79,14 +79,14 @@ Public Class Form2
     End Sub
 
     Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim t As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf asri))
+        Dim t As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf SelectAllKinds))
         t.Start()
     End Sub
     ''' <summary>
     ''' Sets every flag True to match the boxes, which all start checked; CheckedChanged fires only
     ''' when a box changes, so untouched boxes rely on these values.
     ''' </summary>
-    Sub asri()
+    Sub SelectAllKinds()
         My.Settings.history = True
         My.Settings.iefile = True
         My.Settings.cookie = True
