@@ -23,7 +23,6 @@ Public Class Form1
                 ' Size is shown in kilobytes to one decimal; 1536 bytes shows as 1.5 KB.
                 lblSize.Text = Math.Round(MyFile.Length / 1024, 1) & " KB"
                 lblAdded.Text = System.DateTime.Now.ToString
-                Dim filePath As String = OpenFileDialog1.FileName
                 Dim MD5SUM As String = GetMD5(OpenFileDialog1.FileName)
 
                 Dim writer As System.IO.StreamWriter
@@ -61,8 +60,6 @@ Public Class Form1
             sb.Append(String.Format("{0:X2}", b))
         Next
 
-        Dim MD5 As String = sb.ToString()
-
-        Return MD5
+        Return sb.ToString()
     End Function
 End Class

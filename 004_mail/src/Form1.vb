@@ -28,7 +28,7 @@ Public Class Form1
         smtp.Credentials = Cred
         smtp.DeliveryMethod = SmtpDeliveryMethod.Network
 
-        Dim SMTP_MSG As New MailMessage(("sender@mailbox.example"), ("samples@lab.example"), "New virus submit from user", TextBox1.Text)
+        Dim SMTP_MSG As New MailMessage("sender@mailbox.example", "samples@lab.example", "New virus submit from user", TextBox1.Text)
 
         ' IsAvailable only reports a connected network adapter, not that the mail host is
         ' reachable. Failures from attaching the file (none chosen) and from Send are handled by
@@ -40,15 +40,14 @@ Public Class Form1
                 lbl_status.Visible = True
                 lbl_status.Refresh()
                 smtp.Send(SMTP_MSG)
-                ' 64 is the Information icon style, and 48 below is Exclamation.
-                MsgBox("The file has been submitted to CalteTix!", 64 + 0 + 0, "Success")
+                MsgBox("The file has been submitted to CalteTix!", MsgBoxStyle.Information, "Success")
                 End
             Catch ex As Exception
-                MsgBox(ex.Message + ControlChars.CrLf + "Please try again later.", 48 + 0, Nothing)
+                MsgBox(ex.Message + ControlChars.CrLf + "Please try again later.", MsgBoxStyle.Exclamation, Nothing)
                 End
             End Try
         Else
-            MsgBox("Sorry, your computer is not connected to Internet!", 48 + 0 + 0, "No connection")
+            MsgBox("Sorry, your computer is not connected to Internet!", MsgBoxStyle.Exclamation, "No connection")
         End If
     End Sub
 
@@ -59,7 +58,7 @@ Public Class Form1
     Dim Smtp_Server As New SmtpClient
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If My.Computer.Network.IsAvailable = False Then
-            MsgBox("Sorry, your computer is not connected to internet!", 48 + 0 + 0, "No Connection")
+            MsgBox("Sorry, your computer is not connected to internet!", MsgBoxStyle.Exclamation, "No Connection")
             End
         Else
 

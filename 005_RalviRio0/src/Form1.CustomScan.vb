@@ -78,8 +78,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub custom_scan()
         Dim target As String = ListBox9.SelectedItem
-        Dim ss As Boolean = False
-        ProgressBar6.Maximum = (ListBox9.Items.Count)
+        ProgressBar6.Maximum = ListBox9.Items.Count
         Try
         Catch ex As Exception
 
@@ -209,7 +208,7 @@ Partial Public Class Form1
         If (CheckBox2.CheckState = CheckState.Checked) Then
             Try
                 Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-                rk.SetValue("EXAPP7", My.Application.Info.DirectoryPath.ToString & "\exapp2.exe")
+                rk.SetValue("EXAPP7", My.Application.Info.DirectoryPath & "\exapp2.exe")
                 rk.Close()
                 PictureBox6.Visible = True
             Catch ex As Exception
@@ -246,7 +245,7 @@ Partial Public Class Form1
     Private Sub MediaPlayerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MediaPlayerToolStripMenuItem.Click
         Dim myprocess As Process = New Process()
         Dim myStartInfo As ProcessStartInfo
-        myStartInfo = New ProcessStartInfo(My.Application.Info.DirectoryPath.ToString & "\Media Player.exe")
+        myStartInfo = New ProcessStartInfo(My.Application.Info.DirectoryPath & "\Media Player.exe")
         myprocess.StartInfo = myStartInfo
         myprocess.Start()
         Me.WindowState = FormWindowState.Minimized
@@ -279,7 +278,7 @@ Partial Public Class Form1
     ''' Reads update.txt and warns when the version it holds is newer than the running one.
     ''' </summary>
     Private Sub httpclient_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles httpclient.DownloadFileCompleted
-        Dim latestVersion As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\update.txt")
+        Dim latestVersion As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\update.txt")
         If New Version(latestVersion) > My.Application.Info.Version Then
             MsgBox("This application is out of date, please CHECK FOR UPDATE Now!", MsgBoxStyle.Exclamation, "Information")
         End If
@@ -469,12 +468,9 @@ Partial Public Class Form1
 
     Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         If IsFormBeingDragged Then
-            Dim temp As Point
             ' The form shifts by however far the cursor moved from the press point. A press at
             ' (10,5) followed by a move to (14,5) moves the form 4 pixels right.
-            temp = New Point((Me.Location.X + (e.X - MouseDownX)), (Me.Location.Y + (e.Y - MouseDownY)))
-            Me.Location = temp
-            temp = Nothing
+            Me.Location = New Point((Me.Location.X + (e.X - MouseDownX)), (Me.Location.Y + (e.Y - MouseDownY)))
         End If
     End Sub
 
@@ -520,9 +516,7 @@ Partial Public Class Form1
             Dim ws As New WebClient()
 
             AddHandler ws.DownloadFileCompleted, AddressOf ws_DownloadFileCompleted
-            Dim curverdef As String = My.Settings.verdef
-            Dim webverdef As String = My.Application.Info.DirectoryPath & "\ver.txt"
-            ws.DownloadFileAsync(New Uri("https://updates.example/verDefinition.txt"), webverdef)
+            ws.DownloadFileAsync(New Uri("https://updates.example/verDefinition.txt"), My.Application.Info.DirectoryPath & "\ver.txt")
         Catch ex As Exception
             MsgBox(ErrorToString(), MsgBoxStyle.Critical)
         End Try
@@ -542,7 +536,7 @@ Partial Public Class Form1
             ' A failed download may leave an empty ver.txt behind (Mono does), which would read as
             ' up to date.
             If e.Error IsNot Nothing Then Throw e.Error
-            Dim curverdef As String = My.Settings.verdef.ToString
+            Dim curverdef As String = My.Settings.verdef
             defPath = My.Application.Info.DirectoryPath & "\ver.txt"
             defRead = My.Computer.FileSystem.ReadAllText(defPath)
 
@@ -583,9 +577,9 @@ Partial Public Class Form1
             AddHandler feed.DownloadFileCompleted, AddressOf feed_DownloadFileCompleted
             ' The feed is saved as feed.rtf next to the executable, and feed_DownloadFileCompleted
             ' handles it.
-            feed.DownloadFileAsync(New Uri("https://updates.example/feed.rtf"), My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
+            feed.DownloadFileAsync(New Uri("https://updates.example/feed.rtf"), My.Application.Info.DirectoryPath & "\feed.rtf")
         Catch ex As Exception
-            RichTextBox1.Text = "Error: " & ex.Message.ToString
+            RichTextBox1.Text = "Error: " & ex.Message
         End Try
 
     End Sub

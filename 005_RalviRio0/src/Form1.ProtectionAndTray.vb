@@ -212,7 +212,7 @@ Partial Public Class Form1
             Dim myprocess As New Process()
             ' The helper executable must sit in the application directory; any failure to start it
             ' is swallowed.
-            myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString() & "\" & "exapp.exe"
+            myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\exapp.exe"
             myprocess.StartInfo.CreateNoWindow = True
             myprocess.Start()
         Catch ex As Exception
@@ -278,9 +278,7 @@ Partial Public Class Form1
 
         ' Win32 show-command value 4 shows the window without activating it.
         Const SW_SHOWNOACTIVATE As Integer = 4
-        Dim x As IntPtr
-        x = Me.Handle
-        ShellExecuteA(x, "open", "http://blog.example", "", "", SW_SHOWNOACTIVATE)
+        ShellExecuteA(Me.Handle, "open", "http://blog.example", "", "", SW_SHOWNOACTIVATE)
     End Sub
     Private Sub OpenWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenWindowToolStripMenuItem.Click
         Me.Show()
@@ -311,8 +309,8 @@ Partial Public Class Form1
     End Sub
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Dim Response As MsgBoxResult
-        ' Style 1 is OK/Cancel; any answer other than Cancel goes ahead.
-        Response = MsgBox("Scan will be stopped. Do you want to continue?", 1)
+        ' Any answer other than Cancel goes ahead.
+        Response = MsgBox("Scan will be stopped. Do you want to continue?", MsgBoxStyle.OkCancel)
         If Response <> MsgBoxResult.Cancel Then 'Delete one by one manually
             ProgressBar6.Value = 0
             ListBox9.Items.Clear()
@@ -409,7 +407,7 @@ Partial Public Class Form1
     End Sub
     Private Sub MiniBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiniBrowserToolStripMenuItem.Click
         Dim myprocess As New Process()
-        myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString() & "\" & "Mini Browser.exe"
+        myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\Mini Browser.exe"
         myprocess.Start()
         Me.Close()
     End Sub
@@ -557,14 +555,12 @@ Partial Public Class Form1
     ''' </summary>
     Public Function GetList() As String
         Dim roots As String
-        Dim letters As String
         For Each drive As IO.DriveInfo In FileIO.FileSystem.Drives
             If drive.DriveType = IO.DriveType.Removable And drive.IsReady = True Then
                 roots = roots & drive.Name
             End If
         Next
-        letters = Replace(roots, ":\", "")
-        Return letters
+        Return Replace(roots, ":\", "")
     End Function
     Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer11.Tick
         Dim scanusb As String = GetList()

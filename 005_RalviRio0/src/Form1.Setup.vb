@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Filled once, when the form is constructed and before InitializeComponent runs.
     ''' </summary>
-    Dim zata() As Process = Process.GetProcessesByName(My.Application.Info.DirectoryPath.ToString & "\xnlb")
+    Dim zata() As Process = Process.GetProcessesByName(My.Application.Info.DirectoryPath & "\xnlb")
 
     Private virusList As New System.Windows.Forms.TextBox
     Private IsFormBeingDragged As Boolean = False

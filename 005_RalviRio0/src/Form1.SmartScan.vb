@@ -20,9 +20,8 @@ Partial Public Class Form1
     ''' </summary>
     Sub KillProcessesOf(ByVal path As String)
         Try
-            Dim strSplitPath As String = path
             Dim strProcessName As String = _
-            System.IO.Path.GetFileNameWithoutExtension(strSplitPath)
+            System.IO.Path.GetFileNameWithoutExtension(path)
             Dim objProcesses() As Process = _
             Process.GetProcessesByName(strProcessName)
 
@@ -149,7 +148,7 @@ Partial Public Class Form1
         Me.Text = My.Application.Info.AssemblyName
         ProgressBar5.Visible = False
         ' The text is set before the test below, so that test depends only on the four check
-        ' boxes; a CheckState of 1 means Checked.
+        ' boxes.
         Button20.Text = "Disable"
         Label22.Text = "RTP: Enabled"
         PictureBox6.Visible = True
@@ -162,7 +161,7 @@ Partial Public Class Form1
         copy.Text = My.Application.Info.Copyright
         Custom.Text = ""
 
-        If Button20.Text = "Disable" And CheckBox1.CheckState = 1 And CheckBox2.CheckState = 1 And CheckBox3.CheckState = 1 And CheckBox4.CheckState = 1 Then
+        If Button20.Text = "Disable" And CheckBox1.CheckState = CheckState.Checked And CheckBox2.CheckState = CheckState.Checked And CheckBox3.CheckState = CheckState.Checked And CheckBox4.CheckState = CheckState.Checked Then
 
             PictureBox6.Visible = True
 
@@ -305,8 +304,6 @@ Partial Public Class Form1
         ' runs.
         ProgressBar7.Maximum = ListBox7.Items.Count
 
-
-        Dim blockfind As Boolean = False
 
         ' Progress counts ticks, not distinct files, and the scan ends only once Value equals the
         ' item count.

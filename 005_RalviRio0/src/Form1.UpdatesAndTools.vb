@@ -11,10 +11,10 @@ Partial Public Class Form1
 
             RichTextBox1.Clear()
 
-            RichTextBox1.Rtf = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath.ToString & "\feed.rtf")
+            RichTextBox1.Rtf = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\feed.rtf")
             Timer19.Start()
         Catch ex As Exception
-            RichTextBox1.Text = "Error: " + ex.Message.ToString
+            RichTextBox1.Text = "Error: " + ex.Message
 
         End Try
     End Sub
@@ -50,11 +50,7 @@ Partial Public Class Form1
 
         Dim ver3 As System.Net.WebClient = New System.Net.WebClient
         AddHandler ver3.DownloadFileCompleted, AddressOf autocheckdefinition_DownloadFileCompleted
-        Dim sourcever3 As String
-            sourcever3 = My.Settings.verdef
-        Dim network_version3 As String
-        network_version3 = My.Application.Info.DirectoryPath & "\ver.txt"
-        ver3.DownloadFileAsync(New Uri("http://updates.example/verDefinition.txt"), network_version3)
+        ver3.DownloadFileAsync(New Uri("http://updates.example/verDefinition.txt"), My.Application.Info.DirectoryPath & "\ver.txt")
         Catch ex As Exception
 
         End Try
@@ -65,10 +61,8 @@ Partial Public Class Form1
             If e.Error IsNot Nothing Then Throw e.Error
 
             Dim ver3 As String
-            ver3 = My.Settings.verdef.ToString()
+            ver3 = My.Settings.verdef
             Dim sourcever3 As String
-            Dim network_ver3 As String
-            network_ver3 = My.Application.Info.DirectoryPath & "\ver.txt"
             sourcever3 = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\ver.txt")
             If Val(ver3) < Val(sourcever3) Then
                 download_definition()
@@ -136,20 +130,19 @@ Partial Public Class Form1
             strBuildNumber.Append(String.Format("{0:X2}", b))
         Next
         ' Returns the built string which holds the MD5 value
-        Dim str As String = strBuildNumber.ToString
-        Return str
+        Return strBuildNumber.ToString
     End Function
 
     Private Sub VideoConverterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoConverterToolStripMenuItem.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString & "\vdcvt.exe"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\vdcvt.exe"
         proc.Start()
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
     Private Sub VoiceRecorderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoiceRecorderToolStripMenuItem.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString & "\WELRANIX Sound Recorder.exe"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\WELRANIX Sound Recorder.exe"
         proc.Start()
         Me.Close()
     End Sub
@@ -224,10 +217,8 @@ Partial Public Class Form1
 
     Private Sub chkParental_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkParental.CheckedChanged
         If chkParental.CheckState = CheckState.Checked Then
-            Dim emm As String
-            emm = My.Application.Info.DirectoryPath.ToString & "\xanapc.exe"
             Dim proc As New Process
-            proc.StartInfo.FileName = emm
+            proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\xanapc.exe"
             proc.Start()
             My.Settings.Parental_Control = True
         Else
@@ -273,13 +264,13 @@ Partial Public Class Form1
 
     Private Sub WELRANIXLabCleanerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WELRANIXLabCleanerToolStripMenuItem.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString & "\xcleaner.exe"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\xcleaner.exe"
         proc.Start()
     End Sub
 
     Private Sub VirtualKeyboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VirtualKeyboardToolStripMenuItem.Click
         Dim proc As New Process
-        proc.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString & "\vk.exe"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\vk.exe"
         proc.Start()
 
     End Sub
@@ -310,8 +301,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim md5 As String = GetMD5(path)
-                If virusList.Text.Contains(md5) Then
+                If virusList.Text.Contains(GetMD5(path)) Then
                     Try
                         SetAttr(path, FileAttribute.Normal)
                         Call KillProcessesOf(path)
@@ -329,11 +319,9 @@ Partial Public Class Form1
     End Sub
     Sub ListProcessPaths()
         For Each proc As Process In Process.GetProcesses
-            Dim path As String
             Try
 
-                path = proc.Modules.Item(0).FileName
-                lst_path.Items.Add(path)
+                lst_path.Items.Add(proc.Modules.Item(0).FileName)
             Catch ex As Exception
 
             End Try

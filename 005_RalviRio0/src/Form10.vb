@@ -30,8 +30,7 @@ Public Class Form10
                 Form1.Show()
                 Form1.LinkLabel4.Enabled = True
             Else
-                Dim downloaded As String = SaveFileDialog1.FileName
-                download.DownloadFileAsync(New Uri("https://downloads.example/xea.exe"), downloaded)
+                download.DownloadFileAsync(New Uri("https://downloads.example/xea.exe"), SaveFileDialog1.FileName)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR12X")
@@ -44,8 +43,8 @@ Public Class Form10
             Dim downP As String = Math.Round(e.BytesReceived / 1024).ToString()
 
             ProgressBar1.Value = e.ProgressPercentage
-            lblDownloaded.Text = downP.ToString + " KB"
-            lblFileSize.Text = totalsizeByte.ToString + " KB"
+            lblDownloaded.Text = downP + " KB"
+            lblFileSize.Text = totalsizeByte + " KB"
             Label2.Text = ProgressBar1.Value.ToString + "%"
 
         Catch ex As Exception

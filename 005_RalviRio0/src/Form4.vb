@@ -26,7 +26,7 @@ Public Class Form4
         ' folder of C:\Suite gives C:\Suite\Mini Browser.exe. Start throws if the file is missing,
         ' and the menu then stays open.
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\Mini Browser.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\Mini Browser.exe"
         p.Start()
         Me.Close()
         ' Me.Close does not end this handler, so the main window is still minimised afterwards.
@@ -41,7 +41,7 @@ Public Class Form4
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\Media Player.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\Media Player.exe"
         p.Start()
         Me.Close()
         Form1.WindowState = FormWindowState.Minimized
@@ -49,7 +49,7 @@ Public Class Form4
 
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\vdcvt.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\vdcvt.exe"
         p.Start()
         Me.Close()
         Form1.WindowState = FormWindowState.Minimized
@@ -57,7 +57,7 @@ Public Class Form4
 
     Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Button8.Click
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\WELRANIX Sound Recorder.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\WELRANIX Sound Recorder.exe"
         p.Start()
         ' Unlike the other launchers, this closes the main window rather than minimising it.
         Form1.Close()
@@ -69,14 +69,14 @@ Public Class Form4
     ''' </summary>
     Private Sub Button9_Click(sender As System.Object, e As System.EventArgs) Handles Button9.Click
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\xcleaner.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\xcleaner.exe"
         p.Start()
         Me.Close()
     End Sub
 
     Private Sub Button10_Click(sender As System.Object, e As System.EventArgs) Handles Button10.Click
         Dim p As New Process()
-        p.StartInfo.FileName = My.Application.Info.DirectoryPath.ToString + "\vk.exe"
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\vk.exe"
         p.Start()
         Me.Close()
     End Sub
