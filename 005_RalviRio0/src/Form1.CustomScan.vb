@@ -90,10 +90,10 @@ Partial Public Class Form1
             Dim MD5 As System.Security.Cryptography.MD5CryptoServiceProvider
             MD5 = New System.Security.Cryptography.MD5CryptoServiceProvider()
             Try
-                Dim Header As System.IO.FileStream
-                Header = New IO.FileStream(target, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
-                MD5.ComputeHash(Header)
-                Header.Close()
+                Dim stream As System.IO.FileStream
+                stream = New IO.FileStream(target, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+                MD5.ComputeHash(stream)
+                stream.Close()
                 Dim hashBytes As Byte() = MD5.Hash
                 Dim hashStringBuilder As New StringBuilder()
                 For Each hashByte As Byte In hashBytes

@@ -160,7 +160,7 @@ Partial Public Class Form1
     ''' Stays Nothing until an SpVoice is created, so any call made before then throws
     ''' NullReferenceException.
     ''' </summary>
-    Dim jack As SpeechLib.SpVoice
+    Dim voice As SpeechLib.SpVoice
     Dim driveLetters As String
 
 #Region "Variables"

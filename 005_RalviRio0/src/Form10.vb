@@ -39,12 +39,12 @@ Public Class Form10
 
     Private Sub download_DownloadProgresschanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Try
-            Dim totalsizeByte As String = Math.Round(e.TotalBytesToReceive / 1024).ToString()
-            Dim downP As String = Math.Round(e.BytesReceived / 1024).ToString()
+            Dim totalKB As String = Math.Round(e.TotalBytesToReceive / 1024).ToString()
+            Dim receivedKB As String = Math.Round(e.BytesReceived / 1024).ToString()
 
             ProgressBar1.Value = e.ProgressPercentage
-            lblDownloaded.Text = downP + " KB"
-            lblFileSize.Text = totalsizeByte + " KB"
+            lblDownloaded.Text = receivedKB + " KB"
+            lblFileSize.Text = totalKB + " KB"
             Label2.Text = ProgressBar1.Value.ToString + "%"
 
         Catch ex As Exception
@@ -66,9 +66,9 @@ Public Class Form10
         End If
         MsgBox("Download setup complete! This application will shutdown and starting installation process.", MsgBoxStyle.Information)
         Try
-            Dim selp As New Process
-            selp.StartInfo.FileName = SaveFileDialog1.FileName
-            selp.Start()
+            Dim installer As New Process
+            installer.StartInfo.FileName = SaveFileDialog1.FileName
+            installer.Start()
         Catch ex As Exception
             MsgBox(ex.Message + " Please start installation process manually!", MsgBoxStyle.Critical)
         End Try
