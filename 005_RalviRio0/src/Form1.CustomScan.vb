@@ -79,10 +79,6 @@ Partial Public Class Form1
     Sub custom_scan()
         Dim target As String = ListBox9.SelectedItem
         ProgressBar6.Maximum = ListBox9.Items.Count
-        Try
-        Catch ex As Exception
-
-        End Try
         ' ProgressBar6 counts files handled, with Maximum equal to the list size. With 3 files,
         ' ticks one to three raise Value to 3, and the fourth tick takes the finish branch.
         If ProgressBar6.Value <> ProgressBar6.Maximum Then

@@ -247,18 +247,18 @@ Partial Public Class Form1
 
         Dim info As String
         Dim info2 As String
-        Dim Version As String
+        Dim versionText As String
 
-        Version = "Ver. " & My.Application.Info.Version.ToString
+        versionText = "Ver. " & My.Application.Info.Version.ToString
         info = "WELRANIXLab Antivirus"
         info2 = info & vbNewLine
         If LinkLabel4.Enabled = False Then
             ' NotifyIcon.Text is limited to 63 characters in .NET Framework, so this text must
             ' stay short. A disabled LinkLabel4 marks a database update in progress.
-            NotifyIcon1.Text = "Updating database..." & vbNewLine & info2 & Version
+            NotifyIcon1.Text = "Updating database..." & vbNewLine & info2 & versionText
 
         Else
-            NotifyIcon1.Text = info2 & Version
+            NotifyIcon1.Text = info2 & versionText
         End If
 
 
@@ -367,10 +367,6 @@ Partial Public Class Form1
     End Sub
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
         Me.Refresh()
-        Try
-        Catch ex As Exception
-
-        End Try
         Dim x As New Threading.Thread(AddressOf LoadVirusList)
         x.Start()
         ContextMenuStrip2.Close()
